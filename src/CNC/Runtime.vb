@@ -1,0 +1,31 @@
+Namespace CNC
+
+    'COnsente di avere un oggetto GLOBALE da richiamare in tutto il progetto
+    Public Class Runtime
+        Public Shared NC As CNC ' Variabile accessibile a tutte le sub e function dell'interro progeto!!!
+
+        'Crea Istanza controllo numerico
+
+        'metodo statico create nc
+        Public Shared Sub CreateNC(ByVal tipoNC As CNC.NcType, ByVal ipTarget As String, ByVal ipPort As String)
+            ' A failing constructor is swallowed here, so NC keeps its previous value (Nothing on
+            ' the first call).
+            Try
+                ' Any other NcType value also leaves NC unchanged.
+                Select Case tipoNC
+                    Case NcType.FANUC
+                        NC = New FANUC(FANUC.ConnectionType.Ethernet, ipTarget, ipPort, "0")
+                    Case NcType.OSAI_OPEN
+                        NC = New OSAI_OPEN(ipTarget)
+                    Case NcType.OSAI_CNDEX
+                        NC = New OSAI(ipTarget)
+                End Select
+
+            Catch ex As Exception
+                Dim x = ex.Message
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace
