@@ -149,7 +149,7 @@ Public Class OSAI_OPEN
         Try
             ' ToolManager reads this block but not the zoom speed below. Other mappings read
             ' neither, yet still get the fixed tool limits.
-            Select Case Settings.Current.MemoryMapping
+            Select Case Settings.h.MemoryMapping
                 Case Config.Settings.MemoryMapping.Default, Config.Settings.MemoryMapping.ToolManager, Config.Settings.MemoryMapping.ToolTable
                     nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3403, Dir)
                     _Matricola = Dir(0)
@@ -173,7 +173,7 @@ Public Class OSAI_OPEN
             _MaxUtensiliGestibili = 300
             _MaxIdUtensile = 300
 
-            Select Case Config.Settings.Current.MemoryMapping
+            Select Case Config.Settings.h.MemoryMapping
                 Case Config.Settings.MemoryMapping.Default, Config.Settings.MemoryMapping.ToolTable
                     nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3425, Dir)
                     ' The accepted range is 1 to 100. Zero, negative or larger values fall back to

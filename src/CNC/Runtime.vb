@@ -13,11 +13,11 @@ Namespace CNC
             Try
                 ' Any other NcType value also leaves NC unchanged.
                 Select Case tipoNC
-                    Case NcType.FANUC
+                    Case CNC.NcType.FANUC
                         NC = New FANUC(FANUC.ConnectionType.Ethernet, ipTarget, ipPort, "0")
-                    Case NcType.OSAI_OPEN
+                    Case CNC.NcType.OSAI_OPEN
                         NC = New OSAI_OPEN(ipTarget)
-                    Case NcType.OSAI_CNDEX
+                    Case CNC.NcType.OSAI_CNDEX
                         NC = New OSAI(ipTarget)
                 End Select
 

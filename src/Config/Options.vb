@@ -4,7 +4,7 @@ Namespace Config
 ''' exposed through CurrentOptions, and the properties are read-only, so values change only when
 ''' CreateOptions reloads the file.
 ''' </summary>
-Friend Class Options
+Public Class Options
     Public Shared CurrentOptions As Options
     Public Shared sPathFile As String
 

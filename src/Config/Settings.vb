@@ -10,7 +10,7 @@ Namespace Config
 ''' Shared-only settings store. h holds the live values and SettingsEdit holds a working copy for
 ''' editors; values move between them only through SettingsToEdit and EditToSettings.
 ''' </summary>
-Friend Class Settings
+Public Class Settings
 
     ''' <summary>
     ''' This is the last array index, not a count. The HEADS_PANEL and TOOLTABLE arrays are sized
@@ -18,7 +18,7 @@ Friend Class Settings
     ''' </summary>
     Private Const MAX_NUM_TOOLTABLE_PATH As Integer = 19
 
-    Friend Enum MemoryMapping
+    Public Enum MemoryMapping
         [Default] = 0
         ElsManager = 1
         ToolManager = 2
@@ -27,7 +27,7 @@ Friend Class Settings
 
 
 #Region "Classes settings properties"
-    Friend Class SettingsProperty
+    Public Class SettingsProperty
 
         <Category("CONFIG"), Browsable(True), DisplayName("DEBUG"), Description("Level of Debug")> _
         Public Property Debug() As Integer = 0
