@@ -1,5 +1,4 @@
 Imports CndexLinkDotNet
-Imports CndexLinkDotNet.Net.Tcp
 Imports System.ComponentModel
 Imports System.Xml.Serialization
 
