@@ -379,7 +379,7 @@ Public Class FANUC
                             If i < 8 Then
                                 _ManineMagazzino(i) = ManineMagazzino_S16(i)
                             Else
-                                _ManineMagazzino(i) = ManineMagazzino_L(i)
+                                _ManineMagazzino(i) = ManineMagazzino_L(i - 8)
                             End If
                         Next i
                     Case Settings.MemoryMapping.Default, Settings.MemoryMapping.ToolManager, Settings.MemoryMapping.ToolTable
@@ -881,8 +881,9 @@ Public Class FANUC
     'integer
     Public Function F_RW_Integer(ByVal bWrite As Boolean, ByVal MemType As MemType, ByVal MemIndex As Integer, _
                                  ByRef Value() As Integer) As Boolean
-        ' Writes put the Integer straight into ldata. Reads rebuild it from the low and high 16
-        ' bits through Conversions.WordsToInteger, so &H00020001 splits into low 1 and high 2.
+        ' Writes put the Integer into ldata through Conversions.IntegerToUnsigned. Reads rebuild
+        ' it from the low and high 16 bits through Conversions.WordsToInteger, so &H00020001
+        ' splits into low 1 and high 2.
         If Value Is Nothing Then
             Throw New System.InvalidOperationException
         End If
@@ -927,7 +928,7 @@ Public Class FANUC
 
                 Dim j As Integer
                 For j = 0 To nItemInThisWrite - 1
-                    pmcrPmcDataInfo.ldata(j) = Value(j + i * F_MAX_ITEM)
+                    pmcrPmcDataInfo.ldata(j) = Conversions.IntegerToUnsigned(Value(j + i * F_MAX_ITEM))
                 Next j
 
                 nRet = Focas1.pmc_wrpmcrng(nLibHandle(1), _
@@ -1226,11 +1227,11 @@ Public Class FANUC
                 For i = 0 To nSettingCount - 1
                     Select Case Size
                         Case 1
-                            Value(i) = splepSetting.cdatas
+                            Value(i) = splepSetting.cdatas(i)
                         Case 2
-                            Value(i) = splepSetting.idatas
+                            Value(i) = splepSetting.idatas(i)
                         Case 3
-                            Value(i) = splepSetting.ldatas
+                            Value(i) = splepSetting.ldatas(i)
                     End Select
                 Next i
             End If

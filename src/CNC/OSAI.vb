@@ -93,8 +93,7 @@ Namespace CNC
         ''' <param name="szRemoteName"></param>
         ''' <remarks></remarks>
         Public Sub New(ByRef szRemoteName As String)
-            ' Me.New() runs first, so _Type and _Descrizione are set before the remote name is
-            ' stored.
+            ' Me.New() runs first, so the remote name is added to _Descrizione once it is stored.
             Me.New()
 
             Try
@@ -106,6 +105,7 @@ Namespace CNC
             End Try
 
             _szRemoteName = szRemoteName
+            _Descrizione &= _szRemoteName
         End Sub
 
         ''' <summary>
@@ -116,7 +116,7 @@ Namespace CNC
         ''' <remarks></remarks>
         Public Sub New()
             ' This overload creates no Cndex instance. Only the remote-name overload does.
-            _Type = NcType.OSAI_OPEN
+            _Type = NcType.OSAI_CNDEX
             _Descrizione = "NC OSAI" & ControlChars.NewLine
             _Descrizione &= "RemoteName: " & _szRemoteName
         End Sub
@@ -1162,7 +1162,7 @@ Namespace CNC
 
 #Region "OSAI Extra"
 
-        Public Overridable Function O_GetNcInfo1(ByRef NcInfo As GETINFO1DATA) As Boolean
+        Public Overridable Function O_GetNcInfo1(ByRef NcInfo As OPENcontrol.GETINFO1DATA) As Boolean
             Dim szError As String = String.Empty
 
             Dim code As Short = 1
