@@ -72,18 +72,26 @@ Namespace OPENcontrol
 
     <Serializable(), XmlType([Namespace]:="urn:OPENcontrol")>
     Public Class GETINTDATA
+        <XmlElement(Order:=0)>
+        Public Property Position As Double
     End Class
 
     <Serializable(), XmlType([Namespace]:="urn:OPENcontrol")>
     Public Class MSGERROR
+        <XmlElement(Order:=0)>
+        Public Property Text As String
     End Class
 
     <Serializable(), XmlType([Namespace]:="urn:OPENcontrol")>
     Public Class MSGEMERGENCY
+        <XmlElement(Order:=0)>
+        Public Property Text As String
     End Class
 
     <Serializable(), XmlType([Namespace]:="urn:OPENcontrol")>
     Public Class MSGANOMALY
+        <XmlElement(Order:=0)>
+        Public Property Text As String
     End Class
 
     <Serializable(), XmlType([Namespace]:="urn:OPENcontrol")>
