@@ -11,7 +11,7 @@ Namespace CNC
             ' A failing constructor is swallowed here, so NC keeps its previous value (Nothing on
             ' the first call).
             Try
-                ' Any other NcType value also leaves NC unchanged.
+                ' DEMO, the one NcType not listed, leaves NC unchanged. SIEMENS takes no address.
                 Select Case tipoNC
                     Case CNC.NcType.FANUC
                         NC = New FANUC(FANUC.ConnectionType.Ethernet, ipTarget, ipPort, "0")
@@ -19,6 +19,8 @@ Namespace CNC
                         NC = New OSAI_OPEN(ipTarget)
                     Case CNC.NcType.OSAI_CNDEX
                         NC = New OSAI(ipTarget)
+                    Case CNC.NcType.SIEMENS
+                        NC = New SIEMENS()
                 End Select
 
             Catch ex As Exception

@@ -586,7 +586,7 @@ Namespace CNC
                     End While
 
                     If Value.Length = 1 Then
-                        Value(0) = CType(items1.Value, Int16)
+                        Value(0) = UnsignedToShort(CType(items1.Value, UInt16))
                     Else
                         Dim i As Int32
                         For i = 0 To Value.Length - 1
@@ -938,8 +938,8 @@ Namespace CNC
                 Data(i).PosTgt = Convert.ToSingle(itemRead(3).Value(i))
             Next
             For Cont As Int32 = 0 To 19
-                Data(Cont).Speed = UIntegerToSingle(CType(itemRead(1).Value(Cont), UInt32))
-                Data(Cont).Load = UIntegerToSingle(CType(itemRead(2).Value(Cont), UInt32))
+                Data(Cont).Speed = CSng(itemRead(1).Value(Cont))
+                Data(Cont).Load = CSng(itemRead(2).Value(Cont))
             Next
 
             Return Data
