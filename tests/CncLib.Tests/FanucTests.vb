@@ -19,8 +19,7 @@ Public Class FanucTests
     End Sub
 
     Private Shared Function Connected() As FANUC
-        Dim dir As String = TestIni.Folder("[NC]", "TYPE=1", "MEMORYMAPPING=1", "[OPTIONS]", "TOOLTABLE_INCH=0")
-        Settings.CreateSettings(dir)
+        Dim dir As String = TestIni.LoadSettings("[NC]", "TYPE=1", "MEMORYMAPPING=1", "[OPTIONS]", "TOOLTABLE_INCH=0")
         Runtime.CreateNC(CNC.CNC.NcType.FANUC, "127.0.0.1", "8193")
         Options.CreateOptions(dir)
         Dim fanuc As FANUC = CType(Runtime.NC, FANUC)

@@ -21,7 +21,7 @@ Public Class OsaiTests
     ''' serial number in the word Connect waits for, and connects.
     ''' </summary>
     Private Shared Function Connected(ByVal mapping As Integer, ByVal serialWord As Integer) As OSAI
-        Settings.CreateSettings(TestIni.Folder("[NC]", "TYPE=4", "MEMORYMAPPING=" & mapping))
+        TestIni.LoadSettings("[NC]", "TYPE=4", "MEMORYMAPPING=" & mapping)
         Dim plc As New Cndex
         Dim session As Short, errClass, errNum As Integer
         plc.OpenSession_C("127.0.0.1", session, errClass, errNum)

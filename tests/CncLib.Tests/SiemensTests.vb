@@ -12,7 +12,7 @@ Public Class SiemensTests
     Private ReadOnly controller As New DataSvc
 
     Public Sub New()
-        Settings.CreateSettings(TestIni.Folder("[NC]", "TYPE=3"))
+        TestIni.LoadSettings("[NC]", "TYPE=3")
         Runtime.CreateNC(Settings.h.TypeNC, "", "")
         nc = CType(Runtime.NC, CncLib.CNC.SIEMENS)
         nc.Connect()

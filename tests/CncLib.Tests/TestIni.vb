@@ -11,4 +11,14 @@ Friend Module TestIni
         If lines.Length > 0 Then File.WriteAllLines(Path.Combine(dir, "CncLib.ini"), lines)
         Return dir
     End Function
+
+    ''' <summary>
+    ''' Loads fresh settings from a test INI holding these lines, and returns its folder.
+    ''' </summary>
+    Function LoadSettings(ByVal ParamArray lines As String()) As String
+        Dim dir As String = Folder(lines)
+        CncLib.Config.Settings.h = Nothing
+        CncLib.Config.Settings.CreateSettings(dir)
+        Return dir
+    End Function
 End Module
