@@ -58,13 +58,15 @@ Public Class Cndex
         Return _session <> 0 AndAlso session = _session
     End Function
 
-    ' The memory of a code of the given kind, or Nothing when the code, index or count is wrong.
-    Private Shared Function Memory(Of T)(ByVal memories As Dictionary(Of Short, T()), ByVal codes As Short(), ByVal code As Short, ByVal index As Integer, ByVal count As Integer) As T()
-        If Array.IndexOf(codes, code) < 0 Or index < 0 Or count < 1 Or index + count > MEMORY_SIZE Then Return Nothing
+    ' Copies count values between data and the memory of a code of the given kind.
+    Private Function Transfer(Of T)(ByVal memories As Dictionary(Of Short, T()), ByVal codes As Short(), ByVal session As Short, ByVal code As Short, ByVal index As Integer, ByVal count As Integer, ByVal data As T(), ByVal write As Boolean, ByRef errClass As Integer, ByRef errNum As Integer) As Short
+        If Not SessionOpen(session) Then Return Fail(SERVER, 29, errClass, errNum)
+        If Array.IndexOf(codes, code) < 0 Or index < 0 Or count < 1 Or index + count > MEMORY_SIZE OrElse data.Length < count Then Return Fail(SERVER, 26, errClass, errNum)
         SyncLock memories
             If Not memories.ContainsKey(code) Then memories(code) = New T(MEMORY_SIZE - 1) {}
-            Return memories(code)
+            If write Then Array.Copy(data, 0, memories(code), index, count) Else Array.Copy(memories(code), index, data, 0, count)
         End SyncLock
+        Return Done(errClass, errNum)
     End Function
 
     Public Function OpenSession_C(ByVal remoteName As String, ByRef session As Short, ByRef errClass As Integer, ByRef errNum As Integer) As Short
@@ -90,43 +92,19 @@ Public Class Cndex
     End Function
 
     Public Function ReadVarWord_C(ByVal session As Short, ByVal code As Short, ByVal process As Short, ByVal index As Integer, ByVal count As Integer, ByVal data As Short(), ByRef errClass As Integer, ByRef errNum As Integer) As Short
-        If Not SessionOpen(session) Then Return Fail(SERVER, 29, errClass, errNum)
-        Dim mem As Short() = Memory(Words, WordCodes, code, index, count)
-        If mem Is Nothing OrElse data.Length < count Then Return Fail(SERVER, 26, errClass, errNum)
-        SyncLock mem
-            Array.Copy(mem, index, data, 0, count)
-        End SyncLock
-        Return Done(errClass, errNum)
+        Return Transfer(Words, WordCodes, session, code, index, count, data, False, errClass, errNum)
     End Function
 
     Public Function WriteVarWord_C(ByVal session As Short, ByVal code As Short, ByVal process As Short, ByVal index As Integer, ByVal count As Integer, ByVal data As Short(), ByRef errClass As Integer, ByRef errNum As Integer) As Short
-        If Not SessionOpen(session) Then Return Fail(SERVER, 29, errClass, errNum)
-        Dim mem As Short() = Memory(Words, WordCodes, code, index, count)
-        If mem Is Nothing OrElse data.Length < count Then Return Fail(SERVER, 26, errClass, errNum)
-        SyncLock mem
-            Array.Copy(data, 0, mem, index, count)
-        End SyncLock
-        Return Done(errClass, errNum)
+        Return Transfer(Words, WordCodes, session, code, index, count, data, True, errClass, errNum)
     End Function
 
     Public Function ReadVarDouble_C(ByVal session As Short, ByVal code As Short, ByVal process As Short, ByVal index As Integer, ByVal count As Integer, ByVal data As Double(), ByRef errClass As Integer, ByRef errNum As Integer) As Short
-        If Not SessionOpen(session) Then Return Fail(SERVER, 29, errClass, errNum)
-        Dim mem As Double() = Memory(Doubles, DoubleCodes, code, index, count)
-        If mem Is Nothing OrElse data.Length < count Then Return Fail(SERVER, 26, errClass, errNum)
-        SyncLock mem
-            Array.Copy(mem, index, data, 0, count)
-        End SyncLock
-        Return Done(errClass, errNum)
+        Return Transfer(Doubles, DoubleCodes, session, code, index, count, data, False, errClass, errNum)
     End Function
 
     Public Function WriteVarDouble_C(ByVal session As Short, ByVal code As Short, ByVal process As Short, ByVal index As Integer, ByVal count As Integer, ByVal data As Double(), ByRef errClass As Integer, ByRef errNum As Integer) As Short
-        If Not SessionOpen(session) Then Return Fail(SERVER, 29, errClass, errNum)
-        Dim mem As Double() = Memory(Doubles, DoubleCodes, code, index, count)
-        If mem Is Nothing OrElse data.Length < count Then Return Fail(SERVER, 26, errClass, errNum)
-        SyncLock mem
-            Array.Copy(data, 0, mem, index, count)
-        End SyncLock
-        Return Done(errClass, errNum)
+        Return Transfer(Doubles, DoubleCodes, session, code, index, count, data, True, errClass, errNum)
     End Function
 
     ' A text record holds at most its length in characters; a record never written reads empty.
