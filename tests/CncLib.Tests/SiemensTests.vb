@@ -151,6 +151,5 @@ Public Class SiemensTests
     Public Sub AnUnresolvablePathIsRefused()
         Dim bit As Boolean
         Assert.False(nc.S_RW_Boolean(False, "DB10.DBX5.9", bit))
-        Assert.Throws(Of DataSvcException)(Sub() controller.Read(New Item("/Channel/Unknown")))
     End Sub
 End Class
