@@ -140,6 +140,19 @@ Public Class OPENcontrolServer
         Return memories(code)
     End Function
 
+    Private Shared Function ReadMemory(Of T)(ByVal memories As Dictionary(Of UShort, T()), ByVal codes As UShort(), ByVal code As UShort, ByVal index As Integer, ByVal count As Integer) As T()
+        Dim value(count - 1) As T
+        Array.Copy(Memory(memories, codes, code, index, count), index, value, 0, count)
+        Return value
+    End Function
+
+    ' Writes the first count of the given values, or refuses when fewer are given.
+    Private Shared Sub WriteMemory(Of T)(ByVal memories As Dictionary(Of UShort, T()), ByVal codes As UShort(), ByVal code As UShort, ByVal index As Integer, ByVal count As Integer, ByVal value As T())
+        Dim mem As T() = Memory(memories, codes, code, index, count)
+        If value Is Nothing OrElse value.Length < count Then Throw New Refusal(2, 26)
+        Array.Copy(value, 0, mem, index, count)
+    End Sub
+
     Private Function Process(ByVal number As UShort) As ProcessState
         If Not Processes.ContainsKey(number) Then Throw New Refusal(4, 512)
         Return Processes(number)
@@ -151,14 +164,10 @@ Public Class OPENcontrolServer
                 Return New BootPhaseEnquiryR With {.retval = 1, .Phase = BOOT_PHASE}
             Case "ReadVarWord"
                 Dim a As ReadVarWord = Read(Of ReadVarWord)(body, name, ns)
-                Dim value(a.NumVar - 1) As UShort
-                Array.Copy(Memory(Words, WordCodes, a.Code, a.Index, a.NumVar), a.Index, value, 0, a.NumVar)
-                Return New ReadVarWordR With {.retval = 1, .Value = value}
+                Return New ReadVarWordR With {.retval = 1, .Value = ReadMemory(Words, WordCodes, a.Code, a.Index, a.NumVar)}
             Case "WriteVarWord"
                 Dim a As WriteVarWord = Read(Of WriteVarWord)(body, name, ns)
-                Dim mem As UShort() = Memory(Words, WordCodes, a.Code, a.Index, a.NumVar)
-                If a.Value Is Nothing OrElse a.Value.Length < a.NumVar Then Throw New Refusal(2, 26)
-                Array.Copy(a.Value, 0, mem, a.Index, a.NumVar)
+                WriteMemory(Words, WordCodes, a.Code, a.Index, a.NumVar, a.Value)
                 Return New WriteVarWordR With {.retval = 1}
             Case "WriteVarWordBit"
                 Dim a As WriteVarWordBit = Read(Of WriteVarWordBit)(body, name, ns)
@@ -169,14 +178,10 @@ Public Class OPENcontrolServer
                 Return New WriteVarWordBitR With {.retval = 1}
             Case "ReadVarDouble"
                 Dim a As ReadVarDouble = Read(Of ReadVarDouble)(body, name, ns)
-                Dim value(a.NumVar - 1) As Double
-                Array.Copy(Memory(Doubles, DoubleCodes, a.Code, a.Index, a.NumVar), a.Index, value, 0, a.NumVar)
-                Return New ReadVarDoubleR With {.retval = 1, .Value = value}
+                Return New ReadVarDoubleR With {.retval = 1, .Value = ReadMemory(Doubles, DoubleCodes, a.Code, a.Index, a.NumVar)}
             Case "WriteVarDouble"
                 Dim a As WriteVarDouble = Read(Of WriteVarDouble)(body, name, ns)
-                Dim mem As Double() = Memory(Doubles, DoubleCodes, a.Code, a.Index, a.NumVar)
-                If a.Value Is Nothing OrElse a.Value.Length < a.NumVar Then Throw New Refusal(2, 26)
-                Array.Copy(a.Value, 0, mem, a.Index, a.NumVar)
+                WriteMemory(Doubles, DoubleCodes, a.Code, a.Index, a.NumVar, a.Value)
                 Return New WriteVarDoubleR With {.retval = 1}
             Case "ReadVarText"
                 ' A text record holds at most its length in characters; one never written reads empty.
