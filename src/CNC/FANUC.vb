@@ -1167,6 +1167,7 @@ Public Class FANUC
         If bWrite Then
             If nSettingCount = 1 Then
                 pslprSettingProInfo.datano = ParamIndex
+                pslprSettingProInfo.type = Axis
                 Select Case Size
                     Case 1
                         pslprSettingProInfo.cdata = Value(0)
@@ -1177,6 +1178,7 @@ Public Class FANUC
                 End Select
             Else
                 splepSetting.datano = CShort(ParamIndex)
+                splepSetting.type = CShort(Axis)
                 Dim i As Integer
                 For i = 0 To nSettingCount - 1
                     Select Case Size

@@ -387,6 +387,7 @@ Public Class Focas1
     Public Shared Function cnc_wrparam(ByVal handle As Integer, ByVal length As Integer, ByRef buf As IODBPSD_3) As Short
         Dim p As Short
         If Not PathOf(handle, p) Then Return EW_HANDLE
+        If buf.type <> -1 Then Return EW_ATTRIB
         Dim w As Integer = Width(length, AxisNames.Length)
         If w = 0 Then Return EW_LENGTH
         For k As Integer = 0 To AxisNames.Length - 1

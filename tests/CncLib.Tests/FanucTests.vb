@@ -165,6 +165,13 @@ Public Class FanucTests
         Dim axes(2) As Object
         nc.F_RW_Param_Integer(False, -1, 1320, 2, axes)
         Assert.Equal(New Object() {10S, -20S, 30S}, axes)
+
+        nc.F_RW_Param_Integer(True, 2, 1825, 3, New Object() {424242})
+        Dim onAxis(0) As Object, noAxis(0) As Object
+        nc.F_RW_Param_Integer(False, 2, 1825, 3, onAxis)
+        nc.F_RW_Param_Integer(False, 0, 1825, 3, noAxis)
+        Assert.Equal(424242, onAxis(0))
+        Assert.Equal(0, noAxis(0))
     End Sub
 
     <Fact>
