@@ -39,7 +39,8 @@ End Class
 ''' The variable store. PLC items: DBn.DBX/DBB/DBW/DBD, MB/MW/MD, EB/EW/ED and AB/AW/AD, with the
 ''' ":[n]" array suffix, and bits as DBn.DBXb.i or Mb.i, Eb.i, Ab.i; bytes, words and double words
 ''' read back as Byte, UInt16 and UInt32, stored high byte first as a PLC holds them. NC items are
-''' the variables SIEMENS.vb reads, addressed as path[u channel, index(, count)]. A path it cannot
+''' the variables SIEMENS.vb reads, addressed as path[u channel, index(, count)]. A path that names
+''' a count is answered with an array, even of one, and written from one. A path it cannot
 ''' resolve throws DataSvcException.
 ''' </summary>
 Public Class DataSvc
@@ -81,16 +82,16 @@ Public Class DataSvc
         End SyncLock
     End Sub
 
-    Private Shared Function Values(ByVal item As Item, ByVal write As Boolean, ByVal count As Integer, ByVal element As Func(Of Integer, Object)) As Object()
+    Private Shared Function Values(ByVal item As Item, ByVal write As Boolean, ByVal count As Integer, ByVal array As Boolean, ByVal element As Func(Of Integer, Object)) As Object()
         If Not write Then
             Dim read(count - 1) As Object
             For k As Integer = 0 To count - 1
                 read(k) = element(k)
             Next
-            item.Value = If(count = 1, read(0), read)
+            item.Value = If(array, read, read(0))
             Return Nothing
         End If
-        If count = 1 Then Return {item.Value}
+        If Not array Then Return {item.Value}
         Dim given As Object() = TryCast(item.Value, Object())
         If given Is Nothing OrElse given.Length <> count Then Throw New DataSvcException("Value does not fit " & item.Path)
         Return given
@@ -111,7 +112,7 @@ Public Class DataSvc
 
         If isBit Then
             Dim mask As Byte = CByte(1 << CInt(m.Groups(6).Value))
-            Dim given As Object() = Values(item, write, count, Function(k) (mem(start + k) And mask) <> 0)
+            Dim given As Object() = Values(item, write, count, m.Groups(7).Success, Function(k) (mem(start + k) And mask) <> 0)
             If write Then
                 For k As Integer = 0 To count - 1
                     mem(start + k) = If(CBool(given(k)), mem(start + k) Or mask, mem(start + k) And Not mask)
@@ -120,7 +121,7 @@ Public Class DataSvc
             Return
         End If
 
-        Dim written As Object() = Values(item, write, count,
+        Dim written As Object() = Values(item, write, count, m.Groups(7).Success,
             Function(k)
                 Dim v As UInteger = 0
                 For b As Integer = 0 To size - 1
@@ -147,7 +148,7 @@ Public Class DataSvc
         If count < 1 Then Throw New DataSvcException("Out of range " & item.Path)
         Dim [default] As Object = NcDefaults(name)
         Dim key As Func(Of Integer, String) = Function(k) name & "|" & unit & "|" & (first + k)
-        Dim written As Object() = Values(item, write, count, Function(k) If(Nc.ContainsKey(key(k)), Nc(key(k)), [default]))
+        Dim written As Object() = Values(item, write, count, m.Groups(4).Success, Function(k) If(Nc.ContainsKey(key(k)), Nc(key(k)), [default]))
         If write Then
             For k As Integer = 0 To count - 1
                 Nc(key(k)) = Convert.ChangeType(written(k), [default].GetType())

@@ -114,6 +114,7 @@ Public Class SiemensTests
         Assert.Equal(New UShort() {11, 12}, tools.elencoUtMem)
         Assert.Equal(New UShort() {21, 22, 23}, tools.tabUt_UT)
         Assert.Equal(90000UI, tools.tabVitaRes(2))
+        Assert.Equal(New UShort() {11}, nc.getAllUtData(2, 1).elencoUtMem)
 
         SetNc("/Channel/SelectedFunctions/ncFktAct[u2,1,#2]", New Object() {"G0", "G17"})
         Dim gcodes(1, 63) As String
