@@ -24,7 +24,7 @@ Public Class Cndex
     ' configured process, and the NC info it reports.
     Public Shared SelectedProcess As Short = 1
     Public Shared ReadOnly PartProgramLines As New Dictionary(Of Short, String()) From {{1, {"", "", "", "", "", "", "", ""}}}
-    Public Shared NcInfo As GETINFO1DATA
+    Public Shared NcInfo As New GETINFO1DATA With {.main_progr_name = ""}
 
     Private Const OK As Short = 1
     Private Const SERVER As Integer = 2

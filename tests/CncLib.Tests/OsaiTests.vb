@@ -133,8 +133,11 @@ Public Class OsaiTests
 
     <Fact>
     Public Sub NcInfo1IsCopiedIntoTheCallersType()
-        Cndex.NcInfo = New Cndex.GETINFO1DATA With {.main_progr_name = "MAIN.PGM", .actual_tool = 12, .real_feed = 1500.5, .status = 3}
         Dim info As New CncLib.OPENcontrol.GETINFO1DATA
+        nc.O_GetNcInfo1(info)
+        Assert.Equal("", info.mainprogrname)
+
+        Cndex.NcInfo = New Cndex.GETINFO1DATA With {.main_progr_name = "MAIN.PGM", .actual_tool = 12, .real_feed = 1500.5, .status = 3}
         nc.O_GetNcInfo1(info)
         Assert.Equal("MAIN.PGM", info.mainprogrname)
         Assert.Equal(12US, info.actualtool)
