@@ -211,12 +211,7 @@ Public Class FanucTests
 
     <Fact>
     Public Sub TheLicenceIsKeptInPmcMemory()
-        nc.Licenza = -5
-        nc.LicenzaScaduta = True
-        Assert.Equal(-5, nc.Licenza)
-        Assert.True(nc.LicenzaScaduta)
-        nc.LicenzaScaduta = False
-        Assert.False(nc.LicenzaScaduta)
+        Licence.AssertKept(nc)
     End Sub
 
     <Fact>

@@ -140,12 +140,7 @@ Public Class SiemensTests
 
     <Fact>
     Public Sub TheLicenceIsKeptInTheDataBlock()
-        nc.Licenza = -5
-        nc.LicenzaScaduta = True
-        Assert.Equal(-5, nc.Licenza)
-        Assert.True(nc.LicenzaScaduta)
-        nc.LicenzaScaduta = False
-        Assert.False(nc.LicenzaScaduta)
+        Licence.AssertKept(nc)
     End Sub
 
     <Fact>
