@@ -212,7 +212,15 @@ Public Class FANUC
                 szStatus = "TRY F_GetCncSeries Connect CNC.FANUC"
                 ' The series must be known before any Is30Series or Is16Series branch runs. It is
                 ' read on handle 1 right after that handle is allocated.
-                F_GetCncSeries()
+                Try
+                    F_GetCncSeries()
+                Catch ex As NcException
+                    szStatus = "ERR F_GetCncSeries Connect CNC.FANUC"
+
+                    Focas1.cnc_freelibhndl(nLibHandle(1))
+                    _bConnected = False
+                    Throw
+                End Try
 
                 'Get max path
                 szStatus = "TRY cnc_getpath Connect CNC.FANUC"

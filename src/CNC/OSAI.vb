@@ -99,9 +99,10 @@ Namespace CNC
             Try
                 Cndex = New CndexLinkDotNet.Cndex
             Catch ex As Exception
-                ' If creation fails, the error is only shown in a message box and Cndex stays
-                ' Nothing. Every later call on it would then fail.
+                ' If creation fails, the error is shown in a message box and passed on as an
+                ' NcException, so no object is left without its library.
                 MsgBox(ex.Message)
+                Throw New NcException(ex.Message, ex)
             End Try
 
             _szRemoteName = szRemoteName
@@ -115,7 +116,7 @@ Namespace CNC
         ''' </summary>
         ''' <remarks></remarks>
         Public Sub New()
-            ' This overload creates no Cndex instance. Only the remote-name overload does.
+            ' This overload creates no Cndex instance; Connect creates it when none is there.
             _Type = NcType.OSAI_CNDEX
             _Descrizione = "NC OSAI" & ControlChars.NewLine
             _Descrizione &= "RemoteName: " & _szRemoteName
@@ -143,6 +144,7 @@ Namespace CNC
             '----------------------
             ' Connessione
             '---------------------
+            If Cndex Is Nothing Then Cndex = New CndexLinkDotNet.Cndex
             nReturn = _
                 Cndex.OpenSession_C(_szRemoteName, _UserSession, _ErrClass, _ErrNum)
             ' When the session cannot be opened, this throws before any boot check, and
@@ -164,6 +166,7 @@ Namespace CNC
                 Cndex.BootPhaseEnquiry_C(_UserSession, nBootPhase, _ErrClass, _ErrNum)
             If O_CheckRetError(nReturn, _ErrClass, _ErrNum, String.Format("BootPhaseEnquiry_C({0},{1}) Connect CNC.OSAI", _UserSession, nBootPhase), szError) Then
                 _bConnected = False
+                Cndex.CloseSession_C(_UserSession, _ErrClass, _ErrNum)
                 Throw New NcException(szError)
             Else
                 ' Only boot phase 4 leads to a connection. Every other phase throws with
@@ -175,20 +178,25 @@ Namespace CNC
                     dTimeStart = Now
 
                     ' This polls every 500 ms until the serial-number word becomes nonzero. The
-                    ' loop ends only through Exit Do, and a read error throws out of Connect from
-                    ' inside it.
+                    ' loop ends only through Exit Do, and a read error closes the session and
+                    ' throws out of Connect from inside it.
                     Do
                         ' The word polled here is the same one GetStaticData later reads as
                         ' _Matricola: 3187 for ElsManager/ToolManager, 3403 for ToolTable and
                         ' mapping 3.
-                        Select Case Config.Settings.h.MemoryMapping
-                            Case Config.Settings.MemoryMapping.ElsManager, Config.Settings.MemoryMapping.ToolManager
-                                'PER IL RECORD 1 - dalla OB510 - associato per la LOCA aggiornata 25/01/2010
-                                nReturn = CShort(O_RW_Short(False, MemTypeWord.MW_CODE, 3187, nData))
-                            Case Config.Settings.MemoryMapping.ToolTable, CType(3, Config.Settings.MemoryMapping)
-                                '3403 Record contenente il numero matricola della LOCA
-                                nReturn = CShort(O_RW_Short(False, MemTypeWord.MW_CODE, 3403, nData))
-                        End Select
+                        Try
+                            Select Case Config.Settings.h.MemoryMapping
+                                Case Config.Settings.MemoryMapping.ElsManager, Config.Settings.MemoryMapping.ToolManager
+                                    'PER IL RECORD 1 - dalla OB510 - associato per la LOCA aggiornata 25/01/2010
+                                    nReturn = CShort(O_RW_Short(False, MemTypeWord.MW_CODE, 3187, nData))
+                                Case Config.Settings.MemoryMapping.ToolTable, CType(3, Config.Settings.MemoryMapping)
+                                    '3403 Record contenente il numero matricola della LOCA
+                                    nReturn = CShort(O_RW_Short(False, MemTypeWord.MW_CODE, 3403, nData))
+                            End Select
+                        Catch ex As NcException
+                            Cndex.CloseSession_C(_UserSession, _ErrClass, _ErrNum)
+                            Throw
+                        End Try
 
                         ' nData starts at zero and is reused on every pass, so a mapping with no
                         ' matching Case keeps reading 0.
@@ -222,6 +230,7 @@ Namespace CNC
                     _bConnected = True
                 Else
                     _bConnected = False
+                    Cndex.CloseSession_C(_UserSession, _ErrClass, _ErrNum)
                     Throw New NcException("ERR BootPhase NOT OK CNC.OSAI")
                 End If
             End If
@@ -296,14 +305,14 @@ Namespace CNC
                             'Limito a 8 i records dei pot escludendo da qua gli altri record non collegati ai pot: al momento non ho verificato
                             If i <= 8 Then
                                 ' Magazines 1 to 8 read words 3164 to 3171. From magazine 9 on,
-                                ' the base is 3188 + (i - 1), so magazine 9 reads word 3196 and
-                                ' magazine 10 reads 3197.
+                                ' the words start at 3188, so magazine 9 reads word 3188 and
+                                ' magazine 10 reads 3189.
                                 nReturn = Cndex.ReadVarWord_C(_UserSession, MemTypeWord.MW_CODE, 0, 3164 + (i - 1), 1, nData, _ErrClass, _ErrNum)
                                 If nReturn <> 0 Then _
                                    _ManineMagazzino(i - 1) = nData(0)
                             Else
                                 '3188 ... : aggiungiamo al read i pots degli altri gruppi
-                                nReturn = Cndex.ReadVarWord_C(_UserSession, MemTypeWord.MW_CODE, 0, 3188 + (i - 1), 1, nData, _ErrClass, _ErrNum)
+                                nReturn = Cndex.ReadVarWord_C(_UserSession, MemTypeWord.MW_CODE, 0, 3188 + (i - 9), 1, nData, _ErrClass, _ErrNum)
                                 If nReturn <> 0 Then _
                                  _ManineMagazzino(i - 1) = nData(0)
                             End If
@@ -352,6 +361,8 @@ Namespace CNC
 
                         For i As Integer = 1 To nLastGroupTemp
                             nReturn = Cndex.ReadVarWord_C(_UserSession, MemTypeWord.MW_CODE, 0, 5520 + (i - 1), 1, nData, _ErrClass, _ErrNum)
+                            ' As above, a failed read leaves the two slots as they were.
+                            If nReturn = 0 Then Continue For
 
                             'EsP5520 1 e 2 e così via..
                             _ManineMagazzino(i * 2 - 2) = ShortToByte(nData(0), 0)

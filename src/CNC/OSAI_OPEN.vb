@@ -61,12 +61,13 @@ Public Class OSAI_OPEN
         ' address is replaced, here by http on port 8080 of the given host.
         Dim endpointName As String = "OPENcontrol"
         Dim remoteEndPoint As String = "http://" & szIpAddress & ":8080"
-        ' If the client cannot be created, the error is only shown in a message box. OPENws stays
-        ' Nothing and the constructor still completes.
+        ' If the client cannot be created, the error is shown in a message box and passed on as
+        ' an NcException, so no object is left without its client.
         Try
             OPENws = New OPENcontrolPortTypeClient(endpointName, remoteEndPoint)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Throw New NcException(ex.Message, ex)
         End Try
         _Descrizione = "NC OSAI OPENcontrol" & vbNewLine
         _Descrizione = _Descrizione & "IpAddress: " & _szIpAddress

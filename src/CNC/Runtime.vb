@@ -8,8 +8,7 @@ Namespace CNC
 
         'metodo statico create nc
         Public Shared Sub CreateNC(ByVal tipoNC As CNC.NcType, ByVal ipTarget As String, ByVal ipPort As String)
-            ' A failing constructor is swallowed here, so NC keeps its previous value (Nothing on
-            ' the first call).
+            ' A failing constructor leaves NC unset and reaches the caller as an NcException.
             Try
                 ' DEMO, the one NcType not listed, leaves NC unchanged. SIEMENS takes no address.
                 Select Case tipoNC
@@ -25,6 +24,8 @@ Namespace CNC
 
             Catch ex As Exception
                 Dim x = ex.Message
+                NC = Nothing
+                Throw New NcException("ERR CreateNC " & x, ex)
             End Try
         End Sub
 

@@ -274,21 +274,21 @@ Namespace CNC
             If bWrite Then
                 Try
                     If MemType = -1 Then    'MERKER
-                        S_RW_Byte(False, -1, MemoryIndex, x)
+                        If Not S_RW_Byte(False, -1, MemoryIndex, x) Then Return False
                         ' The whole byte is read, one bit is changed, and the byte is written
                         ' back. The other seven bits are rewritten with the values read a moment
-                        ' earlier. BitIndex is expected in 0 to 7. For BitIndex 3 the mask is 2^3
-                        ' = 8, which Or sets and And Not clears.
+                        ' earlier; a failed read writes nothing. BitIndex is expected in 0 to 7.
+                        ' For BitIndex 3 the mask is 2^3 = 8, which Or sets and And Not clears.
                         If Value Then x(0) = x(0) Or Math.Pow(2, BitIndex) Else x(0) = x(0) And Not CLng(Math.Pow(2, BitIndex))
-                        S_RW_Byte(True, -1, MemoryIndex, x)
+                        If Not S_RW_Byte(True, -1, MemoryIndex, x) Then Return False
                     ElseIf MemType = -3 Then     'INPUT
-                        S_RW_Byte(False, -3, MemoryIndex, x)
+                        If Not S_RW_Byte(False, -3, MemoryIndex, x) Then Return False
                         If Value Then x(0) = x(0) Or Math.Pow(2, BitIndex) Else x(0) = x(0) And Not CLng(Math.Pow(2, BitIndex))
-                        S_RW_Byte(True, -3, MemoryIndex, x)
+                        If Not S_RW_Byte(True, -3, MemoryIndex, x) Then Return False
                     ElseIf MemType = -4 Then     'OUTPUT
-                        S_RW_Byte(False, -4, MemoryIndex, x)
+                        If Not S_RW_Byte(False, -4, MemoryIndex, x) Then Return False
                         If Value Then x(0) = x(0) Or Math.Pow(2, BitIndex) Else x(0) = x(0) And Not CLng(Math.Pow(2, BitIndex))
-                        S_RW_Byte(True, -4, MemoryIndex, x)
+                        If Not S_RW_Byte(True, -4, MemoryIndex, x) Then Return False
 
                     Else
                         items1 = New Item(valBoolean)
@@ -307,6 +307,7 @@ Namespace CNC
                     End If
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -315,18 +316,18 @@ Namespace CNC
                     items1 = New Item(valBoolean)
 
                     If MemType = -1 Then    'MERKER
-                        S_RW_Byte(False, -1, MemoryIndex, x)
+                        If Not S_RW_Byte(False, -1, MemoryIndex, x) Then Return False
                         ' The bit reads True when the masked byte equals the bit weight. Byte 10
                         ' with BitIndex 1 gives 10 And 2 = 2, so True. With BitIndex 2 it gives 0,
                         ' so False.
                         Value = (x(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
 
                     ElseIf MemType = -3 Then     'INPUT
-                        S_RW_Byte(False, -3, MemoryIndex, x)
+                        If Not S_RW_Byte(False, -3, MemoryIndex, x) Then Return False
                         Value = (x(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
 
                     ElseIf MemType = -4 Then     'OUTPUT
-                        S_RW_Byte(False, -4, MemoryIndex, x)
+                        If Not S_RW_Byte(False, -4, MemoryIndex, x) Then Return False
                         Value = (x(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
 
                     Else
@@ -343,6 +344,7 @@ Namespace CNC
                         Value = CType(items1.Value, Boolean)
                     End If
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -403,10 +405,10 @@ Namespace CNC
 
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
-                    ' A DataSvcException is caught just above with no action, so it falls through
-                    ' to Return True. Only other exceptions reach this line and give False. Every
-                    ' S_RW_ method in this class follows this same pattern.
+                    ' A DataSvcException, like any other, gives False. Every S_RW_ method in this
+                    ' class follows this same pattern.
                     Return False
                 End Try
             Else
@@ -435,6 +437,7 @@ Namespace CNC
                     End If
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -487,6 +490,7 @@ Namespace CNC
 
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -515,6 +519,7 @@ Namespace CNC
                     End If
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -567,6 +572,7 @@ Namespace CNC
 
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -595,6 +601,7 @@ Namespace CNC
                     End If
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -647,6 +654,7 @@ Namespace CNC
 
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -675,6 +683,7 @@ Namespace CNC
                     End If
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -730,6 +739,7 @@ Namespace CNC
 
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -758,6 +768,7 @@ Namespace CNC
                     End If
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -815,6 +826,7 @@ Namespace CNC
 
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -843,6 +855,7 @@ Namespace CNC
                     End If
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -874,6 +887,7 @@ Namespace CNC
                         Exit While
                     End While
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try
@@ -894,6 +908,7 @@ Namespace CNC
                     Value = CType(items1.Value, Double)
 
                 Catch exDS1 As DataSvcException
+                    Return False
                 Catch ex As Exception
                     Return False
                 End Try

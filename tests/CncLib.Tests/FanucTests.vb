@@ -215,6 +215,12 @@ Public Class FanucTests
     End Sub
 
     <Fact>
+    Public Sub AControllerThatCannotBeCreatedLeavesNoneBehind()
+        Assert.Throws(Of NcException)(Sub() Runtime.CreateNC(CNC.CNC.NcType.FANUC, "127.0.0.1", "no port"))
+        Assert.Null(Runtime.NC)
+    End Sub
+
+    <Fact>
     Public Sub ARefusedCallComesBackAsAnNcException()
         Dim b As Byte
         Assert.Throws(Of NcException)(Function() nc.F_RW_Byte(False, CType(50, MemType), 0, b))

@@ -45,13 +45,18 @@ Public Class OsaiTests
         Assert.EndsWith("RemoteName: 127.0.0.1", nc.Descrizione)
         nc.Disconnect()
         Assert.False(nc.Connected)
+
+        Dim direct As New OSAI()
+        direct.Connect()
+        Assert.True(direct.Connected)
+        direct.Disconnect()
     End Sub
 
     <Fact>
     Public Sub StaticDataOfTheElsManagerMapping()
         nc.O_RW_Short(True, MemTypeWord.MW_CODE, 3161, New Short() {2, 0, 10})
         nc.O_RW_Short(True, MemTypeWord.MW_CODE, 3164, New Short() {1, 2, 1, 2, 1, 2, 1, 2})
-        nc.O_RW_Short(True, MemTypeWord.MW_CODE, 3196, New Short() {9, 10})
+        nc.O_RW_Short(True, MemTypeWord.MW_CODE, 3188, New Short() {9, 10})
         nc.O_RW_Short(True, MemTypeWord.MW_CODE, 3921, New Short() {75})
 
         nc.GetStaticData()

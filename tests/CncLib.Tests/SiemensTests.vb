@@ -147,5 +147,7 @@ Public Class SiemensTests
     Public Sub AnUnresolvablePathIsRefused()
         Dim bit As Boolean
         Assert.False(nc.S_RW_Boolean(False, "DB10.DBX5.9", bit))
+        Assert.False(nc.S_RW_Word(True, 10, 65535, New UShort() {1}))
+        Assert.False(nc.S_RW_Boolean(True, -1, 65536, 0, True))
     End Sub
 End Class
