@@ -218,7 +218,7 @@ Public Class Settings
                 .HeadsPanel_Name(j) = iniFile.GetString("HEADS_PANEL", "HEADNAME" + (j + 1).ToString, "")
             Next
 
-            .ControlPosition = New Rectangle(iniFile.GetInteger("POSITION", "LEFT", 60), iniFile.GetInteger("POSITION", "TOP", 80), _
+            .ControlPosition = New Rectangle(iniFile.GetInteger("POSITION", "LEFT", 80), iniFile.GetInteger("POSITION", "TOP", 60), _
                                              iniFile.GetInteger("POSITION", "WIDTH", 800), iniFile.GetInteger("POSITION", "HEIGHT", 600))
 
 
@@ -258,12 +258,12 @@ Public Class Settings
                 .ToolTable_Remote = iniFile.GetBoolean("TOOLTABLE", "REMOTE", False)
 
                 Dim iCount As Integer
+                .ToolTable_CountPaths = 0
                 For iCount = 0 To MAX_NUM_TOOLTABLE_PATH
                     .ToolTable_Path(iCount) = iniFile.GetString("TOOLTABLE", "PATH" + (iCount + 1).ToString, "")
                     .ToolTable_Descr(iCount) = iniFile.GetString("TOOLTABLE", "DESCRIPTION" + (iCount + 1).ToString, "")
                     ' The count is one past the highest non-empty slot, so gaps are included. For
-                    ' example, with only PATH2 and PATH5 set it becomes 5. It is never lowered
-                    ' here, so if the file has no paths, the earlier count remains.
+                    ' example, with only PATH2 and PATH5 set it becomes 5, and with none it is 0.
                     If .ToolTable_Path(iCount) <> "" Then .ToolTable_CountPaths = iCount + 1
 
                 Next
@@ -302,14 +302,14 @@ Public Class Settings
             iniFile.WriteInteger("TOOLTABLE", "REMOTE", IIf(.ToolTable_Remote, 1, 0))
             Dim i As Integer
             For i = 0 To MAX_NUM_TOOLTABLE_PATH
-                ' Empty slots are skipped, so a path cleared in the editor leaves its old key in
-                ' the file, and it returns on the next load.
-                If .ToolTable_Path(i) <> "" Then
+                ' An empty slot is written only over a key the file still holds, so a path
+                ' cleared in the editor is cleared in the file too.
+                If .ToolTable_Path(i) <> "" Or iniFile.GetString("TOOLTABLE", "PATH" + (i + 1).ToString, "") <> "" Then
                     iniFile.WriteString("TOOLTABLE", "PATH" + (i + 1).ToString, .ToolTable_Path(i))
                 End If
             Next
             For i = 0 To MAX_NUM_TOOLTABLE_PATH
-                If .ToolTable_Descr(i) <> "" Then
+                If .ToolTable_Descr(i) <> "" Or iniFile.GetString("TOOLTABLE", "DESCRIPTION" + (i + 1).ToString, "") <> "" Then
                     iniFile.WriteString("TOOLTABLE", "DESCRIPTION" + (i + 1).ToString, .ToolTable_Descr(i))
                 End If
             Next

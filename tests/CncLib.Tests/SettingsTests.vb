@@ -38,7 +38,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub SavedBooleansComeBackFromOneAndZero()
+    Public Sub SavedValuesComeBackAndAClearedPathStaysCleared()
         Dim dir As String = TestIni.Folder("[POSITION]", "ALWAYSONTOP=0")
         Settings.CreateSettings(dir)
         Settings.h.AlwaysOnTop = True
@@ -56,6 +56,13 @@ Public Class SettingsTests
         Assert.True(Settings.h.AlwaysOnTop)
         Assert.True(Settings.h.ToolTable_Remote)
         Assert.Equal("C:\T1", Settings.h.ToolTable_Path(0))
+
+        Settings.SettingsToEdit()
+        Settings.SettingsEdit.ToolTable_Path(0) = ""
+        Settings.EditToSettings()
+        Settings.SaveToFile()
+        Settings.LoadSettings()
+        Assert.Equal("", Settings.h.ToolTable_Path(0))
     End Sub
 
     <Fact>
