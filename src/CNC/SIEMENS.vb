@@ -192,19 +192,19 @@ Namespace CNC
 
             While True
                 Try
-                    Dim items1(0) As Item
+                    Dim lineItems(0) As Item
 
                     ' Path 0 is treated as channel 1; any other value is used as the channel
                     ' number.
                     If Path = 0 Then
-                        items1(0) = New Item("/Channel/ProgramInfo/actBlock[u1,1]")
+                        lineItems(0) = New Item("/Channel/ProgramInfo/actBlock[u1,1]")
                     Else
-                        items1(0) = New Item("/Channel/ProgramInfo/actBlock[u" & Path & ",1]")
+                        lineItems(0) = New Item("/Channel/ProgramInfo/actBlock[u" & Path & ",1]")
                     End If
 
-                    m_DataSvcRW.Read(items1)
+                    m_DataSvcRW.Read(lineItems)
 
-                    Line = CType(items1(0).Value, String)
+                    Line = CType(lineItems(0).Value, String)
 
                 Catch ex As DataSvcBusyException
                     Continue While
@@ -261,43 +261,43 @@ Namespace CNC
 
 
         Public Overloads Function S_RW_Boolean(ByVal bWrite As Boolean, ByVal MemType As System.Int32, ByVal MemoryIndex As System.Int32, ByVal BitIndex As Int32, ByRef Value As Boolean) As Boolean
-            Dim valBoolean As String
+            Dim itemPath As String
 
-            Dim items1 As Item
+            Dim dataItem As Item
 
-            Dim x() As Byte = {0}
+            Dim byteBuffer() As Byte = {0}
 
             ' The DB bit address is built for every MemType, but it is used only when MemType is
-            ' not -1, -3 or -4.
-            valBoolean = "DB" & MemType.ToString & ".DBX" & MemoryIndex.ToString & "." & BitIndex.ToString
+            ' not MEM_S_M, MEM_S_E or MEM_S_A.
+            itemPath = "DB" & MemType.ToString & ".DBX" & MemoryIndex.ToString & "." & BitIndex.ToString
 
             If bWrite Then
                 Try
-                    If MemType = -1 Then    'MERKER
-                        If Not S_RW_Byte(False, -1, MemoryIndex, x) Then Return False
+                    If MemType = MEM_S_M Then    'MERKER
+                        If Not S_RW_Byte(False, MEM_S_M, MemoryIndex, byteBuffer) Then Return False
                         ' The whole byte is read, one bit is changed, and the byte is written
                         ' back. The other seven bits are rewritten with the values read a moment
                         ' earlier; a failed read writes nothing. BitIndex is expected in 0 to 7.
                         ' For BitIndex 3 the mask is 2^3 = 8, which Or sets and And Not clears.
-                        If Value Then x(0) = x(0) Or Math.Pow(2, BitIndex) Else x(0) = x(0) And Not CLng(Math.Pow(2, BitIndex))
-                        If Not S_RW_Byte(True, -1, MemoryIndex, x) Then Return False
-                    ElseIf MemType = -3 Then     'INPUT
-                        If Not S_RW_Byte(False, -3, MemoryIndex, x) Then Return False
-                        If Value Then x(0) = x(0) Or Math.Pow(2, BitIndex) Else x(0) = x(0) And Not CLng(Math.Pow(2, BitIndex))
-                        If Not S_RW_Byte(True, -3, MemoryIndex, x) Then Return False
-                    ElseIf MemType = -4 Then     'OUTPUT
-                        If Not S_RW_Byte(False, -4, MemoryIndex, x) Then Return False
-                        If Value Then x(0) = x(0) Or Math.Pow(2, BitIndex) Else x(0) = x(0) And Not CLng(Math.Pow(2, BitIndex))
-                        If Not S_RW_Byte(True, -4, MemoryIndex, x) Then Return False
+                        If Value Then byteBuffer(0) = byteBuffer(0) Or Math.Pow(2, BitIndex) Else byteBuffer(0) = byteBuffer(0) And Not CLng(Math.Pow(2, BitIndex))
+                        If Not S_RW_Byte(True, MEM_S_M, MemoryIndex, byteBuffer) Then Return False
+                    ElseIf MemType = MEM_S_E Then     'INPUT
+                        If Not S_RW_Byte(False, MEM_S_E, MemoryIndex, byteBuffer) Then Return False
+                        If Value Then byteBuffer(0) = byteBuffer(0) Or Math.Pow(2, BitIndex) Else byteBuffer(0) = byteBuffer(0) And Not CLng(Math.Pow(2, BitIndex))
+                        If Not S_RW_Byte(True, MEM_S_E, MemoryIndex, byteBuffer) Then Return False
+                    ElseIf MemType = MEM_S_A Then     'OUTPUT
+                        If Not S_RW_Byte(False, MEM_S_A, MemoryIndex, byteBuffer) Then Return False
+                        If Value Then byteBuffer(0) = byteBuffer(0) Or Math.Pow(2, BitIndex) Else byteBuffer(0) = byteBuffer(0) And Not CLng(Math.Pow(2, BitIndex))
+                        If Not S_RW_Byte(True, MEM_S_A, MemoryIndex, byteBuffer) Then Return False
 
                     Else
-                        items1 = New Item(valBoolean)
+                        dataItem = New Item(itemPath)
 
-                        items1.Value = Value
+                        dataItem.Value = Value
 
                         While True
                             Try
-                                m_DataSvcRW.Write(items1)
+                                m_DataSvcRW.Write(dataItem)
                             Catch exDSBE As DataSvcBusyException
                                 Continue While
                             End Try
@@ -313,27 +313,27 @@ Namespace CNC
                 End Try
             Else
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
-                    If MemType = -1 Then    'MERKER
-                        If Not S_RW_Byte(False, -1, MemoryIndex, x) Then Return False
+                    If MemType = MEM_S_M Then    'MERKER
+                        If Not S_RW_Byte(False, MEM_S_M, MemoryIndex, byteBuffer) Then Return False
                         ' The bit reads True when the masked byte equals the bit weight. Byte 10
                         ' with BitIndex 1 gives 10 And 2 = 2, so True. With BitIndex 2 it gives 0,
                         ' so False.
-                        Value = (x(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
+                        Value = (byteBuffer(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
 
-                    ElseIf MemType = -3 Then     'INPUT
-                        If Not S_RW_Byte(False, -3, MemoryIndex, x) Then Return False
-                        Value = (x(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
+                    ElseIf MemType = MEM_S_E Then     'INPUT
+                        If Not S_RW_Byte(False, MEM_S_E, MemoryIndex, byteBuffer) Then Return False
+                        Value = (byteBuffer(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
 
-                    ElseIf MemType = -4 Then     'OUTPUT
-                        If Not S_RW_Byte(False, -4, MemoryIndex, x) Then Return False
-                        Value = (x(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
+                    ElseIf MemType = MEM_S_A Then     'OUTPUT
+                        If Not S_RW_Byte(False, MEM_S_A, MemoryIndex, byteBuffer) Then Return False
+                        Value = (byteBuffer(0) And (Math.Pow(2, BitIndex))) = Math.Pow(2, BitIndex)
 
                     Else
                         While True
                             Try
-                                m_DataSvcRW.Read(items1)
+                                m_DataSvcRW.Read(dataItem)
                             Catch exDSBE As DataSvcBusyException
                                 Continue While
                             End Try
@@ -341,7 +341,7 @@ Namespace CNC
                             Exit While
                         End While
 
-                        Value = CType(items1.Value, Boolean)
+                        Value = CType(dataItem.Value, Boolean)
                     End If
                 Catch exDS1 As DataSvcException
                     Return False
@@ -353,21 +353,21 @@ Namespace CNC
 
         End Function
         ''' <summary>
-        ''' MemType -1 addresses merker bytes (MB), -3 inputs (EB) and -4 outputs (AB). Any other
-        ''' value is taken as a data block number. The Word, Short, DWord, Integer and Real variants
-        ''' use the same mapping with W or D widths.
+        ''' MemType MEM_S_M (-1) addresses merker bytes (MB), MEM_S_E (-3) inputs (EB) and MEM_S_A
+        ''' (-4) outputs (AB). Any other value is taken as a data block number. The Word, Short, DWord,
+        ''' Integer and Real variants use the same mapping with W or D widths.
         ''' </summary>
         Public Overloads Function S_RW_Byte(ByVal bWrite As Boolean, ByVal MemType As System.Int32, ByVal MemoryIndex As System.Int32, ByRef Value() As Byte) As Boolean
-            Dim valBoolean As String
-            Dim items1 As Item
-            If MemType = -1 Then    'MERKER
-                valBoolean = "MB" & MemoryIndex.ToString
-            ElseIf MemType = -3 Then     'INPUT
-                valBoolean = "EB" & MemoryIndex.ToString
-            ElseIf MemType = -4 Then     'OUTPUT
-                valBoolean = "AB" & MemoryIndex.ToString
+            Dim itemPath As String
+            Dim dataItem As Item
+            If MemType = MEM_S_M Then    'MERKER
+                itemPath = "MB" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_E Then     'INPUT
+                itemPath = "EB" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_A Then     'OUTPUT
+                itemPath = "AB" & MemoryIndex.ToString
             Else
-                valBoolean = "DB" & MemType.ToString & ".DBB" & MemoryIndex.ToString
+                itemPath = "DB" & MemType.ToString & ".DBB" & MemoryIndex.ToString
             End If
 
             ' Arrays longer than one element get the ":[n]" count suffix and are moved as one
@@ -375,27 +375,27 @@ Namespace CNC
             ' is read outside the Try, so a Nothing array raises to the caller instead of
             ' returning False.
             If Value.Length > 1 Then
-                valBoolean = valBoolean & ":[" & Value.Length.ToString & "]"
+                itemPath = itemPath & ":[" & Value.Length.ToString & "]"
             End If
             If bWrite Then
 
                 Try
 
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     If Value.Length = 1 Then
-                        items1.Value = Value(0)
+                        dataItem.Value = Value(0)
                     Else
                         Dim i As Int32
-                        items1.Value = New Object(Value.Length - 1) {}
+                        dataItem.Value = New Object(Value.Length - 1) {}
                         For i = 0 To Value.Length - 1
-                            items1.Value(i) = Value(i)
+                            dataItem.Value(i) = Value(i)
                         Next
                     End If
 
                     While True
                         Try
-                            m_DataSvcRW.Write(items1)
+                            m_DataSvcRW.Write(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -414,11 +414,11 @@ Namespace CNC
             Else
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     While True
                         Try
-                            m_DataSvcRW.Read(items1)
+                            m_DataSvcRW.Read(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -428,11 +428,11 @@ Namespace CNC
 
 
                     If Value.Length = 1 Then
-                        Value(0) = CType(items1.Value, Byte)
+                        Value(0) = CType(dataItem.Value, Byte)
                     Else
                         Dim i As Int32
                         For i = 0 To Value.Length - 1
-                            Value(i) = CType(items1.Value(i), Byte)
+                            Value(i) = CType(dataItem.Value(i), Byte)
                         Next
                     End If
 
@@ -446,41 +446,41 @@ Namespace CNC
         End Function
 
         Public Overloads Function S_RW_Word(ByVal bWrite As Boolean, ByVal MemType As System.Int32, ByVal MemoryIndex As System.Int32, ByRef Value() As UInt16) As Boolean
-            Dim valBoolean As String
-            Dim items1 As Item
-            If MemType = -1 Then    'MERKER
-                valBoolean = "MW" & MemoryIndex.ToString
-            ElseIf MemType = -3 Then     'INPUT
-                valBoolean = "EW" & MemoryIndex.ToString
-            ElseIf MemType = -4 Then     'OUTPUT
-                valBoolean = "AW" & MemoryIndex.ToString
+            Dim itemPath As String
+            Dim dataItem As Item
+            If MemType = MEM_S_M Then    'MERKER
+                itemPath = "MW" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_E Then     'INPUT
+                itemPath = "EW" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_A Then     'OUTPUT
+                itemPath = "AW" & MemoryIndex.ToString
             Else
-                valBoolean = "DB" & MemType.ToString & ".DBW" & MemoryIndex.ToString
+                itemPath = "DB" & MemType.ToString & ".DBW" & MemoryIndex.ToString
             End If
 
             If Value.Length > 1 Then
-                valBoolean = valBoolean & ":[" & Value.Length.ToString & "]"
+                itemPath = itemPath & ":[" & Value.Length.ToString & "]"
             End If
             If bWrite Then
 
                 Try
 
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     If Value.Length = 1 Then
-                        items1.Value = Value(0)
+                        dataItem.Value = Value(0)
                     Else
                         Dim i As Int32
-                        items1.Value = New Object(Value.Length - 1) {}
+                        dataItem.Value = New Object(Value.Length - 1) {}
                         For i = 0 To Value.Length - 1
-                            items1.Value(i) = Value(i)
+                            dataItem.Value(i) = Value(i)
                         Next
                     End If
 
 
                     While True
                         Try
-                            m_DataSvcRW.Write(items1)
+                            m_DataSvcRW.Write(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -497,11 +497,11 @@ Namespace CNC
             Else
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     While True
                         Try
-                            m_DataSvcRW.Read(items1)
+                            m_DataSvcRW.Read(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -510,11 +510,11 @@ Namespace CNC
                     End While
 
                     If Value.Length = 1 Then
-                        Value(0) = CType(items1.Value, UInt16)
+                        Value(0) = CType(dataItem.Value, UInt16)
                     Else
                         Dim i As Int32
                         For i = 0 To Value.Length - 1
-                            Value(i) = CType(items1.Value(i), UInt16)
+                            Value(i) = CType(dataItem.Value(i), UInt16)
                         Next
                     End If
 
@@ -528,41 +528,41 @@ Namespace CNC
         End Function
 
         Public Overloads Function S_RW_Short(ByVal bWrite As Boolean, ByVal MemType As System.Int32, ByVal MemoryIndex As System.Int32, ByRef Value() As Int16) As Boolean
-            Dim valBoolean As String
-            Dim items1 As Item
-            If MemType = -1 Then    'MERKER
-                valBoolean = "MW" & MemoryIndex.ToString
-            ElseIf MemType = -3 Then     'INPUT
-                valBoolean = "EW" & MemoryIndex.ToString
-            ElseIf MemType = -4 Then     'OUTPUT
-                valBoolean = "AW" & MemoryIndex.ToString
+            Dim itemPath As String
+            Dim dataItem As Item
+            If MemType = MEM_S_M Then    'MERKER
+                itemPath = "MW" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_E Then     'INPUT
+                itemPath = "EW" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_A Then     'OUTPUT
+                itemPath = "AW" & MemoryIndex.ToString
             Else
-                valBoolean = "DB" & MemType.ToString & ".DBW" & MemoryIndex.ToString
+                itemPath = "DB" & MemType.ToString & ".DBW" & MemoryIndex.ToString
             End If
 
             If Value.Length > 1 Then
-                valBoolean = valBoolean & ":[" & Value.Length.ToString & "]"
+                itemPath = itemPath & ":[" & Value.Length.ToString & "]"
             End If
             If bWrite Then
 
                 Try
 
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     If Value.Length = 1 Then
-                        items1.Value = ShortToUnsigned(Value(0))
+                        dataItem.Value = ShortToUnsigned(Value(0))
                     Else
                         Dim i As Int32
-                        items1.Value = New Object(Value.Length - 1) {}
+                        dataItem.Value = New Object(Value.Length - 1) {}
                         For i = 0 To Value.Length - 1
-                            items1.Value(i) = ShortToUnsigned(Value(i))
+                            dataItem.Value(i) = ShortToUnsigned(Value(i))
                         Next
                     End If
 
 
                     While True
                         Try
-                            m_DataSvcRW.Write(items1)
+                            m_DataSvcRW.Write(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -579,11 +579,11 @@ Namespace CNC
             Else
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     While True
                         Try
-                            m_DataSvcRW.Read(items1)
+                            m_DataSvcRW.Read(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -592,11 +592,11 @@ Namespace CNC
                     End While
 
                     If Value.Length = 1 Then
-                        Value(0) = UnsignedToShort(CType(items1.Value, UInt16))
+                        Value(0) = UnsignedToShort(CType(dataItem.Value, UInt16))
                     Else
                         Dim i As Int32
                         For i = 0 To Value.Length - 1
-                            Value(i) = UnsignedToShort(CType(items1.Value(i), UInt16))
+                            Value(i) = UnsignedToShort(CType(dataItem.Value(i), UInt16))
                         Next
                     End If
 
@@ -610,41 +610,41 @@ Namespace CNC
         End Function
 
         Public Overloads Function S_RW_DWord(ByVal bWrite As Boolean, ByVal MemType As System.Int32, ByVal MemoryIndex As System.Int32, ByRef Value() As System.UInt32) As Boolean
-            Dim valBoolean As String
-            Dim items1 As Item
-            If MemType = -1 Then    'MERKER
-                valBoolean = "MD" & MemoryIndex.ToString
-            ElseIf MemType = -3 Then     'INPUT
-                valBoolean = "ED" & MemoryIndex.ToString
-            ElseIf MemType = -4 Then     'OUTPUT
-                valBoolean = "AD" & MemoryIndex.ToString
+            Dim itemPath As String
+            Dim dataItem As Item
+            If MemType = MEM_S_M Then    'MERKER
+                itemPath = "MD" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_E Then     'INPUT
+                itemPath = "ED" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_A Then     'OUTPUT
+                itemPath = "AD" & MemoryIndex.ToString
             Else
-                valBoolean = "DB" & MemType.ToString & ".DBD" & MemoryIndex.ToString
+                itemPath = "DB" & MemType.ToString & ".DBD" & MemoryIndex.ToString
             End If
 
             If Value.Length > 1 Then
-                valBoolean = valBoolean & ":[" & Value.Length.ToString & "]"
+                itemPath = itemPath & ":[" & Value.Length.ToString & "]"
             End If
             If bWrite Then
 
                 Try
 
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     If Value.Length = 1 Then
-                        items1.Value = Value(0)
+                        dataItem.Value = Value(0)
                     Else
                         Dim i As Int32
-                        items1.Value = New Object(Value.Length - 1) {}
+                        dataItem.Value = New Object(Value.Length - 1) {}
                         For i = 0 To Value.Length - 1
-                            items1.Value(i) = Value(i)
+                            dataItem.Value(i) = Value(i)
                         Next
                     End If
 
 
                     While True
                         Try
-                            m_DataSvcRW.Write(items1)
+                            m_DataSvcRW.Write(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -661,11 +661,11 @@ Namespace CNC
             Else
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     While True
                         Try
-                            m_DataSvcRW.Read(items1)
+                            m_DataSvcRW.Read(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -674,11 +674,11 @@ Namespace CNC
                     End While
 
                     If Value.Length = 1 Then
-                        Value(0) = CType(items1.Value, UInt32)
+                        Value(0) = CType(dataItem.Value, UInt32)
                     Else
                         Dim i As Int32
                         For i = 0 To Value.Length - 1
-                            Value(i) = CType(items1.Value(i), UInt32)
+                            Value(i) = CType(dataItem.Value(i), UInt32)
                         Next
                     End If
 
@@ -695,41 +695,41 @@ Namespace CNC
         ''' differs.
         ''' </summary>
         Public Overloads Function S_RW_Integer(ByVal bWrite As Boolean, ByVal MemType As System.Int32, ByVal MemoryIndex As System.Int32, ByRef Value() As Int32) As Boolean
-            Dim valBoolean As String
-            Dim items1 As Item
-            If MemType = -1 Then    'MERKER
-                valBoolean = "MD" & MemoryIndex.ToString
-            ElseIf MemType = -3 Then     'INPUT
-                valBoolean = "ED" & MemoryIndex.ToString
-            ElseIf MemType = -4 Then     'OUTPUT
-                valBoolean = "AD" & MemoryIndex.ToString
+            Dim itemPath As String
+            Dim dataItem As Item
+            If MemType = MEM_S_M Then    'MERKER
+                itemPath = "MD" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_E Then     'INPUT
+                itemPath = "ED" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_A Then     'OUTPUT
+                itemPath = "AD" & MemoryIndex.ToString
             Else
-                valBoolean = "DB" & MemType.ToString & ".DBD" & MemoryIndex.ToString
+                itemPath = "DB" & MemType.ToString & ".DBD" & MemoryIndex.ToString
             End If
 
             If Value.Length > 1 Then
-                valBoolean = valBoolean & ":[" & Value.Length.ToString & "]"
+                itemPath = itemPath & ":[" & Value.Length.ToString & "]"
             End If
             If bWrite Then
 
                 Try
 
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     If Value.Length = 1 Then
-                        items1.Value = IntegerToUnsigned(Value(0))
+                        dataItem.Value = IntegerToUnsigned(Value(0))
                     Else
                         Dim i As Int32
-                        items1.Value = New Object(Value.Length - 1) {}
+                        dataItem.Value = New Object(Value.Length - 1) {}
                         For i = 0 To Value.Length - 1
-                            items1.Value(i) = IntegerToUnsigned(Value(i))
+                            dataItem.Value(i) = IntegerToUnsigned(Value(i))
                         Next
                     End If
 
 
                     While True
                         Try
-                            m_DataSvcRW.Write(items1)
+                            m_DataSvcRW.Write(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -746,11 +746,11 @@ Namespace CNC
             Else
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     While True
                         Try
-                            m_DataSvcRW.Read(items1)
+                            m_DataSvcRW.Read(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -759,11 +759,11 @@ Namespace CNC
                     End While
 
                     If Value.Length = 1 Then
-                        Value(0) = UnsignedToInteger(CType(items1.Value, UInt32))
+                        Value(0) = UnsignedToInteger(CType(dataItem.Value, UInt32))
                     Else
                         Dim i As Int32
                         For i = 0 To Value.Length - 1
-                            Value(i) = UnsignedToInteger(CType(items1.Value(i), UInt32))
+                            Value(i) = UnsignedToInteger(CType(dataItem.Value(i), UInt32))
                         Next
                     End If
 
@@ -781,42 +781,42 @@ Namespace CNC
         ''' SingleToUInteger on write and UIntegerToSingle on read.
         ''' </summary>
         Public Overloads Function S_RW_Real(ByVal bWrite As Boolean, ByVal MemType As System.Int32, ByVal MemoryIndex As System.Int32, ByRef Value() As Single) As Boolean
-            Dim valBoolean As String
-            Dim items1 As Item
-            If MemType = -1 Then    'MERKER
-                valBoolean = "MD" & MemoryIndex.ToString
-            ElseIf MemType = -3 Then     'INPUT
-                valBoolean = "ED" & MemoryIndex.ToString
-            ElseIf MemType = -4 Then     'OUTPUT
-                valBoolean = "AD" & MemoryIndex.ToString
+            Dim itemPath As String
+            Dim dataItem As Item
+            If MemType = MEM_S_M Then    'MERKER
+                itemPath = "MD" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_E Then     'INPUT
+                itemPath = "ED" & MemoryIndex.ToString
+            ElseIf MemType = MEM_S_A Then     'OUTPUT
+                itemPath = "AD" & MemoryIndex.ToString
             Else
-                valBoolean = "DB" & MemType.ToString & ".DBD" & MemoryIndex.ToString
+                itemPath = "DB" & MemType.ToString & ".DBD" & MemoryIndex.ToString
             End If
 
             If Value.Length > 1 Then
-                valBoolean = valBoolean & ":[" & Value.Length.ToString & "]"
+                itemPath = itemPath & ":[" & Value.Length.ToString & "]"
             End If
             If bWrite Then
 
                 Try
 
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     If Value.Length = 1 Then
 
-                        items1.Value = SingleToUInteger(Value(0))
+                        dataItem.Value = SingleToUInteger(Value(0))
                     Else
                         Dim i As Int32
-                        items1.Value = New Object(Value.Length - 1) {}
+                        dataItem.Value = New Object(Value.Length - 1) {}
                         For i = 0 To Value.Length - 1
-                            items1.Value(i) = SingleToUInteger(Value(i))
+                            dataItem.Value(i) = SingleToUInteger(Value(i))
                         Next
                     End If
 
 
                     While True
                         Try
-                            m_DataSvcRW.Write(items1)
+                            m_DataSvcRW.Write(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -833,11 +833,11 @@ Namespace CNC
             Else
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
                     While True
                         Try
-                            m_DataSvcRW.Read(items1)
+                            m_DataSvcRW.Read(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -846,11 +846,11 @@ Namespace CNC
                     End While
 
                     If Value.Length = 1 Then
-                        Value(0) = UIntegerToSingle(CType(items1.Value, UInt32))
+                        Value(0) = UIntegerToSingle(CType(dataItem.Value, UInt32))
                     Else
                         Dim i As Int32
                         For i = 0 To Value.Length - 1
-                            Value(i) = UIntegerToSingle(CType(items1.Value(i), UInt32))
+                            Value(i) = UIntegerToSingle(CType(dataItem.Value(i), UInt32))
                         Next
                     End If
 
@@ -868,18 +868,18 @@ Namespace CNC
         ''' Addresses R parameter MemoryIndex of channel nPath, which defaults to channel 1.
         ''' </summary>
         Public Overloads Function S_RW_R_LReal(ByVal bWrite As Boolean, ByVal MemoryIndex As System.Int32, ByRef Value As Double, Optional ByVal nPath As System.Int32 = 1) As Boolean
-            Dim valBoolean As String = "/channel/parameter/r[u" & nPath.ToString & "," & MemoryIndex.ToString & "]"
-            Dim items1 As Item
+            Dim itemPath As String = "/channel/parameter/r[u" & nPath.ToString & "," & MemoryIndex.ToString & "]"
+            Dim dataItem As Item
             If bWrite Then
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
 
-                    items1.Value = Value
+                    dataItem.Value = Value
 
                     While True
                         Try
-                            m_DataSvcRW.Write(items1)
+                            m_DataSvcRW.Write(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -894,10 +894,10 @@ Namespace CNC
             Else
 
                 Try
-                    items1 = New Item(valBoolean)
+                    dataItem = New Item(itemPath)
                     While True
                         Try
-                            m_DataSvcRW.Read(items1)
+                            m_DataSvcRW.Read(dataItem)
                         Catch exDSBE As DataSvcBusyException
                             Continue While
                         End Try
@@ -905,7 +905,7 @@ Namespace CNC
                         Exit While
                     End While
 
-                    Value = CType(items1.Value, Double)
+                    Value = CType(dataItem.Value, Double)
 
                 Catch exDS1 As DataSvcException
                     Return False
