@@ -182,14 +182,13 @@ Namespace CNC
                     ' throws out of Connect from inside it.
                     Do
                         ' The word polled here is the same one GetStaticData later reads as
-                        ' _Matricola: 3187 for ElsManager/ToolManager, 3403 for ToolTable and
-                        ' mapping 3.
+                        ' _Matricola: 3187 for ElsManager/ToolManager, 3403 for ToolTable.
                         Try
                             Select Case Config.Settings.h.MemoryMapping
                                 Case Config.Settings.MemoryMapping.ElsManager, Config.Settings.MemoryMapping.ToolManager
                                     'PER IL RECORD 1 - dalla OB510 - associato per la LOCA aggiornata 25/01/2010
                                     nReturn = CShort(O_RW_Short(False, MemTypeWord.MW_CODE, 3187, nData))
-                                Case Config.Settings.MemoryMapping.ToolTable, CType(3, Config.Settings.MemoryMapping)
+                                Case Config.Settings.MemoryMapping.ToolTable
                                     '3403 Record contenente il numero matricola della LOCA
                                     nReturn = CShort(O_RW_Short(False, MemTypeWord.MW_CODE, 3403, nData))
                             End Select
@@ -320,10 +319,10 @@ Namespace CNC
 
                     ' In this layout two magazines share one word from 5520 on. Byte 0 goes to the
                     ' even array index and byte 1 to the odd one.
-                    Case Config.Settings.MemoryMapping.ToolTable, CType(3, Config.Settings.MemoryMapping)
+                    Case Config.Settings.MemoryMapping.ToolTable
 
-                        'Definisce se i dati partono da 5520 o no
-                        Dim bSewFromSingleRecorDword As Boolean
+                        'Definisce se il numero di magazzini è pari
+                        Dim bMagazziniPari As Boolean
 
                         'Leggo il numero matricola che è fisso e non utile ad identificare una LOCA inserita nel tool manager
                         nReturn = Cndex.ReadVarWord_C(_UserSession, MemTypeWord.MW_CODE, 0, 3403, 1, nData, _ErrClass, _ErrNum)
@@ -353,7 +352,7 @@ Namespace CNC
                         ' 5521 into indices 0 to 3. 5 magazines read 5520 to 5522, and the third
                         ' word fills only index 4.
                         If _Magazzini Mod 2 = 0 Then
-                            bSewFromSingleRecorDword = True
+                            bMagazziniPari = True
                             nLastGroupTemp = _Magazzini / 2
                         Else 'EsP E' DISPARI
                             nLastGroupTemp = Int(_Magazzini / 2) + 1
@@ -368,7 +367,7 @@ Namespace CNC
                             _ManineMagazzino(i * 2 - 2) = ShortToByte(nData(0), 0)
                             ' With an odd count, byte 1 of the last word has no array slot and is
                             ' ignored. Writing it would go past the end of _ManineMagazzino.
-                            If Not bSewFromSingleRecorDword And i = nLastGroupTemp Then
+                            If Not bMagazziniPari And i = nLastGroupTemp Then
                                 'Solo se è l'ultimo e se non escluso con l'impostazione Main
                             Else
                                 _ManineMagazzino(i * 2 - 1) = ShortToByte(nData(0), 1)
@@ -530,14 +529,14 @@ Namespace CNC
                         ' B1 fills the even byte offset i*2 and B2 the odd offset i*2+1, both
                         ' shifted by MemOrderStart. For 3 bytes from slot 1, word 0 gets (kept
                         ' byte, Value(0)) and word 1 gets (Value(1), Value(2)).
-                        B1 = CType(Value(i * 2 - MemOrderStart), Byte)
+                        B1 = Value(i * 2 - MemOrderStart)
                     End If
 
                     Dim B2 As Byte
                     If i = nData.Length - 1 AndAlso bEndDispari Then
                         B2 = bEndData
                     Else
-                        B2 = CType(Value(i * 2 + 1 - MemOrderStart), Byte)
+                        B2 = Value(i * 2 + 1 - MemOrderStart)
                     End If
 
                     ' All words are sent in one write starting at MemIndex, so the preserved edge
@@ -872,7 +871,7 @@ Namespace CNC
             Dim l_ProcessId As Integer
 
             Dim szLine0 As String = ""
-            Dim _szLineCurr As String = ""
+            Dim szLineCurr As String = ""
             Dim szLine2 As String = ""
             Dim szLine3 As String = ""
             Dim szLine4 As String = ""
@@ -883,10 +882,10 @@ Namespace CNC
             ' ricavo il ProcessId
             Me.O_GetSelectedProcess(l_ProcessId)
 
-            nReturn = Cndex.GetPartProgramLines_C(_UserSession, l_ProcessId, szLine0, _szLineCurr, szLine2, szLine3, szLine4, szLine5, szLine6, szLine7, _ErrClass, _ErrNum)
+            nReturn = Cndex.GetPartProgramLines_C(_UserSession, l_ProcessId, szLine0, szLineCurr, szLine2, szLine3, szLine4, szLine5, szLine6, szLine7, _ErrClass, _ErrNum)
             ' Line is assigned before the error check, so it is overwritten even when the call
             ' fails and an exception follows. Only the second of the eight returned lines is used.
-            Line = _szLineCurr
+            Line = szLineCurr
 
             If O_CheckRetError(nReturn, _ErrClass, _ErrNum, "GetPartProgramLines_C O_GetActiveLineProgram CNC.OSAI", szError) Then
                 Throw New NcException("ERR GetPartProgramLines_C O_GetActiveLineProgram CNC.OSAI")

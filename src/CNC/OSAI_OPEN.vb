@@ -142,7 +142,7 @@ Public Class OSAI_OPEN
     ''' </summary>
     Public Overrides Sub GetStaticData()
         Dim Value(0) As Integer
-        Dim Dir(0) As Short
+        Dim ValueShorts(0) As Short
         Dim ValueBytes(0) As Byte
 
         If bStaticDataReaded Then Exit Sub
@@ -152,12 +152,12 @@ Public Class OSAI_OPEN
             ' neither, yet still get the fixed tool limits.
             Select Case Settings.h.MemoryMapping
                 Case Config.Settings.MemoryMapping.Default, Config.Settings.MemoryMapping.ToolManager, Config.Settings.MemoryMapping.ToolTable
-                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3403, Dir)
-                    _Matricola = Dir(0)
-                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3405, Dir)
-                    _Teste = Dir(0)
-                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3407, Dir)
-                    _Magazzini = Dir(0)
+                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3403, ValueShorts)
+                    _Matricola = ValueShorts(0)
+                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3405, ValueShorts)
+                    _Teste = ValueShorts(0)
+                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3407, ValueShorts)
+                    _Magazzini = ValueShorts(0)
                     ' A magazine count of 0 gives an empty array.
                     ReDim _ManineMagazzino(_Magazzini - 1)
                     ' 20 bytes (10 words) are always read from MW 2900 starting at byte 0. Only
@@ -176,11 +176,11 @@ Public Class OSAI_OPEN
 
             Select Case Config.Settings.h.MemoryMapping
                 Case Config.Settings.MemoryMapping.Default, Config.Settings.MemoryMapping.ToolTable
-                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3425, Dir)
+                    nReturn = O_RW_Short(False, MemTypeWord.MW_CODE, 3425, ValueShorts)
                     ' The accepted range is 1 to 100. Zero, negative or larger values fall back to
                     ' 1.
-                    If Dir(0) > 0 And Dir(0) <= 100 Then
-                        _ZoomSpeed = Dir(0)
+                    If ValueShorts(0) > 0 And ValueShorts(0) <= 100 Then
+                        _ZoomSpeed = ValueShorts(0)
                     Else
                         _ZoomSpeed = 1
                     End If
@@ -214,33 +214,33 @@ Public Class OSAI_OPEN
             Try
                 If bWrite Then
                     ' *** Scrittura Bit
-                    Dim WriteVarRa As WriteVarWordBitR
-                    Dim WriteVaraArg As New WriteVarWordBit
-                    WriteVaraArg.Code = CType(MemType, UShort)
-                    WriteVaraArg.Index = CType(MemIndex, UInt16)
-                    WriteVaraArg.BitIndex = CType(MemBit, UInt16)
+                    Dim WriteVarWordBitR As WriteVarWordBitR
+                    Dim WriteVarWordBitArg As New WriteVarWordBit
+                    WriteVarWordBitArg.Code = CType(MemType, UShort)
+                    WriteVarWordBitArg.Index = CType(MemIndex, UInt16)
+                    WriteVarWordBitArg.BitIndex = CType(MemBit, UInt16)
                     ' The bit is sent with its index. The rest of the word is neither read nor
                     ' sent from here.
-                    WriteVaraArg.BitValue = CType(IIf(Value = True, 1, 0), UInt16)
-                    WriteVarRa = OPENws.WriteVarWordBit(WriteVaraArg)
-                    If O_CheckRetError(WriteVarRa.retval, WriteVarRa.ErrClass, WriteVarRa.ErrNum, $"WriteVarWordBit({System.Enum.GetName(MemType.GetType, MemType)},{MemIndex}) O_RW_Boolean CNC.OSAI_OPEN", szMsg) Then
+                    WriteVarWordBitArg.BitValue = CType(IIf(Value = True, 1, 0), UInt16)
+                    WriteVarWordBitR = OPENws.WriteVarWordBit(WriteVarWordBitArg)
+                    If O_CheckRetError(WriteVarWordBitR.retval, WriteVarWordBitR.ErrClass, WriteVarWordBitR.ErrNum, $"WriteVarWordBit({System.Enum.GetName(MemType.GetType, MemType)},{MemIndex}) O_RW_Boolean CNC.OSAI_OPEN", szMsg) Then
                         Throw New NcException(szMsg)
                     End If
                 Else
                     ' *** Lettura Bit
-                    Dim VarReadWordBitR As ReadVarWordR
+                    Dim VarReadWordR As ReadVarWordR
                     Dim VarReadArg As New ReadVarWord
                     VarReadArg.Code = CType(MemType, UInt16)
                     VarReadArg.Index = CType(MemIndex, UInt16)
                     VarReadArg.NumVar = 1
-                    VarReadWordBitR = OPENws.ReadVarWord(VarReadArg)
-                    If O_CheckRetError(VarReadWordBitR.retval, VarReadWordBitR.ErrClass, VarReadWordBitR.ErrNum, $"ReadVarWord({System.Enum.GetName(MemType.GetType, MemType)},{MemIndex}) O_RW_Boolean CNC.OSAI_OPEN", szMsg) Then
+                    VarReadWordR = OPENws.ReadVarWord(VarReadArg)
+                    If O_CheckRetError(VarReadWordR.retval, VarReadWordR.ErrClass, VarReadWordR.ErrNum, $"ReadVarWord({System.Enum.GetName(MemType.GetType, MemType)},{MemIndex}) O_RW_Boolean CNC.OSAI_OPEN", szMsg) Then
                         Throw New NcException(szMsg)
                     End If
                     ' Reads one word and tests one bit, so MemBit is expected in 0 to 15. Example:
                     ' MemBit 3 gives mask 8, so word 10 (binary 1010) yields True and word 5
                     ' (binary 0101) yields False.
-                    If (VarReadWordBitR.Value(0) And (2 ^ MemBit)) = (2 ^ MemBit) Then
+                    If (VarReadWordR.Value(0) And (2 ^ MemBit)) = (2 ^ MemBit) Then
                         Value = True
                     Else
                         Value = False
@@ -266,7 +266,7 @@ Public Class OSAI_OPEN
     ''' </summary>
     Public Overrides Function O_RW_Byte(ByVal bWrite As Boolean, ByVal MemType As MemTypeWord, ByVal MemIndex As Integer, ByVal MemOrderStart As Integer, ByRef Value() As Byte) As Boolean
         Dim szMsg As String = ""
-        Dim isFirstByteEvenOrder As Boolean = (MemOrderStart <> 0)
+        Dim isFirstByteUnevenOrder As Boolean = (MemOrderStart <> 0)
         Dim isLastByteUnevenOrder As Boolean = ((Value.Length + MemOrderStart) Mod 2) <> 0
         Dim FirstByte As Byte
         Dim LastByte As Byte
@@ -281,7 +281,7 @@ Public Class OSAI_OPEN
                 If bWrite Then
                     ' *** Scrittura Byte
                     ' Leggo primo byte e/o ultimo byte se scrittura non parte da byte 0 o se termina su metà della word
-                    If isFirstByteEvenOrder Then
+                    If isFirstByteUnevenOrder Then
                         ' Whole words are written back. So the half of the first word that comes
                         ' before MemOrderStart is read first, to keep its current value. Only half
                         ' 0 is taken from it.
@@ -302,7 +302,7 @@ Public Class OSAI_OPEN
                         ' Example with 3 bytes from start 1: word 0 = (FirstByte, Value(0)) and
                         ' word 1 = (Value(1), Value(2)). With 2 bytes from start 1, word 1 becomes
                         ' (Value(1), LastByte).
-                        If cntWord = 0 AndAlso isFirstByteEvenOrder Then
+                        If cntWord = 0 AndAlso isFirstByteUnevenOrder Then
                             op1 = FirstByte
                         Else
                             op1 = Value(cntWord * 2 - MemOrderStart)
@@ -819,7 +819,7 @@ Public Class OSAI_OPEN
     ''' </summary>
     Public Overrides Function O_GetAxisTab(ByVal ProcessId As Short, ByRef AxisTable() As Char, ByRef AxisIdTable() As Short) As Boolean
         Dim szMsg As String = ""
-        Dim Score As Integer
+        Dim Slot As Integer
         Dim Index As Integer
         Dim GetAxesInfo3R As GetAxesInfo3R
         Dim GetAxesInfo3Arg As New GetAxesInfo3
@@ -833,14 +833,14 @@ Public Class OSAI_OPEN
                     Throw New NcException(szMsg)
                 End If
 
-                For Score = 0 To 63
+                For Slot = 0 To 63
 
                     ' Axis names with codes 97 to 122 (lowercase a to z) and code 83 ("S") are
                     ' skipped.
-                    If GetAxesInfo3R.AxOwnerList(Score) = ProcessId AndAlso ((GetAxesInfo3R.AxNameList(Score) < 97 Or GetAxesInfo3R.AxNameList(Score) > 122) And Not GetAxesInfo3R.AxNameList(Score) = 83) Then
-                        AxisTable(Index) = Chr(GetAxesInfo3R.AxNameList(Score))
+                    If GetAxesInfo3R.AxOwnerList(Slot) = ProcessId AndAlso ((GetAxesInfo3R.AxNameList(Slot) < 97 Or GetAxesInfo3R.AxNameList(Slot) > 122) And Not GetAxesInfo3R.AxNameList(Slot) = 83) Then
+                        AxisTable(Index) = Chr(GetAxesInfo3R.AxNameList(Slot))
                         ' Ids are 1-based, so slot 0 is stored as 1.
-                        AxisIdTable(Index) = (Score + 1)
+                        AxisIdTable(Index) = (Slot + 1)
                         Index += 1
                     End If
                 Next
@@ -970,7 +970,7 @@ Public Class OSAI_OPEN
                 ' The caller's array length sets how many axes are asked for. On return, AxisPos
                 ' is replaced by the reply's array, so its length after the call is whatever the
                 ' reply holds.
-                getAxesPositionArg.NumAxis = CType(AxisPos.Length, Integer)
+                getAxesPositionArg.NumAxis = AxisPos.Length
                 getAxesPositionArg.Select = tipoPos
 
                 getAxesPositionR = OPENws.GetAxesPosition(getAxesPositionArg)
