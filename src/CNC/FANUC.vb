@@ -355,7 +355,7 @@ Public Class FANUC
     Public Overrides Sub GetStaticData()
         Dim nRet As Integer
         Dim nWord As UInt16
-        Dim cDummy As Byte
+        Dim cZoomSpeed As Byte
 
         Dim nAttrezzaggioAutomatico As UInt32 = 0
 
@@ -419,14 +419,14 @@ Public Class FANUC
                 'velocita canc manuale
                 Select Case Settings.h.MemoryMapping
                     Case Settings.MemoryMapping.ElsManager
-                        F_RW_Byte(False, MemType.D, 6792, cDummy)
+                        F_RW_Byte(False, MemType.D, 6792, cZoomSpeed)
                     Case Settings.MemoryMapping.Default, Settings.MemoryMapping.ToolManager, Settings.MemoryMapping.ToolTable
-                        F_RW_Byte(False, MemType.D, 3330, cDummy)
+                        F_RW_Byte(False, MemType.D, 3330, cZoomSpeed)
                 End Select
                 ' The accepted range is 1 to 100, with CM_PARAM as the upper bound; 0 or anything
                 ' above 100 falls back to 1. Changing CM_PARAM changes this limit.
-                If cDummy > 0 And cDummy <= CM_PARAM Then
-                    _ZoomSpeed = cDummy
+                If cZoomSpeed > 0 And cZoomSpeed <= CM_PARAM Then
+                    _ZoomSpeed = cZoomSpeed
                 Else
                     _ZoomSpeed = 1
                 End If
@@ -448,25 +448,25 @@ Public Class FANUC
     ''' IndexOutOfRangeException. Each bit costs a separate PMC read on handle 1.
     ''' </summary>
     Public Function GetActivePath() As Integer
-        Dim bDummy As Boolean
+        Dim bPathBit As Boolean
 
         'path
         GetActivePath = 1
-        F_RW_Boolean(False, MemType.G, 63, 0, bDummy)
-        If bDummy Then
+        F_RW_Boolean(False, MemType.G, 63, 0, bPathBit)
+        If bPathBit Then
             GetActivePath += 1
         End If
 
-        F_RW_Boolean(False, MemType.G, 62, 7, bDummy)
-        If bDummy Then
+        F_RW_Boolean(False, MemType.G, 62, 7, bPathBit)
+        If bPathBit Then
             GetActivePath += 2
         End If
-        F_RW_Boolean(False, MemType.G, 408, 1, bDummy)
-        If bDummy Then
+        F_RW_Boolean(False, MemType.G, 408, 1, bPathBit)
+        If bPathBit Then
             GetActivePath += 4
         End If
-        F_RW_Boolean(False, MemType.G, 408, 2, bDummy)
-        If bDummy Then
+        F_RW_Boolean(False, MemType.G, 408, 2, bPathBit)
+        If bPathBit Then
             GetActivePath += 8
         End If
     End Function
@@ -511,20 +511,20 @@ Public Class FANUC
             Throw New NcException("ERR pmc_rdpmcrng F_RW_Boolean CNC.FANUC")
         End If
 
-        Dim dummy As Short
-        dummy = pmcrPmcDataInfo.cdata(0)
+        Dim nPmcByte As Short
+        nPmcByte = pmcrPmcDataInfo.cdata(0)
         ' Math.Pow gives a Double that is combined with the Short. For MemBit 5 the mask is 32, so
         ' a byte of 65 becomes 97 when set and stays 65 when cleared.
         If bWrite Then
             If Value Then
                 'set bit
-                dummy = dummy Or Math.Pow(2, MemBit)
+                nPmcByte = nPmcByte Or Math.Pow(2, MemBit)
             Else
                 'reset bit
-                dummy = dummy And Not (Math.Pow(2, MemBit))
+                nPmcByte = nPmcByte And Not (Math.Pow(2, MemBit))
             End If
 
-            pmcrPmcDataInfo.cdata(0) = dummy
+            pmcrPmcDataInfo.cdata(0) = nPmcByte
 
 
             nInputRet = Focas1.pmc_wrpmcrng(nLibHandle(1), _
@@ -541,7 +541,7 @@ Public Class FANUC
                 Return False
             End If
         Else
-            If (dummy And Math.Pow(2, MemBit)) = Math.Pow(2, MemBit) Then
+            If (nPmcByte And Math.Pow(2, MemBit)) = Math.Pow(2, MemBit) Then
                 Value = True
             Else
                 Value = False
@@ -693,9 +693,9 @@ Public Class FANUC
             'data type
             pmcrPmcDataInfo.type_d = N_WORD_TYPE
             'start number
-            pmcrPmcDataInfo.datano_s = CInt(MemIndex + i * 2 * F_MAX_ITEM)
+            pmcrPmcDataInfo.datano_s = MemIndex + i * 2 * F_MAX_ITEM
             'end number
-            pmcrPmcDataInfo.datano_e = CInt(MemIndex + i * 2 * F_MAX_ITEM + 2 * nItemInThisWrite - 1)
+            pmcrPmcDataInfo.datano_e = MemIndex + i * 2 * F_MAX_ITEM + 2 * nItemInThisWrite - 1
             'size of transfer buffer
             nLenDatiBuffer = 8 + 2 * nItemInThisWrite
 
@@ -827,9 +827,9 @@ Public Class FANUC
             'data type
             pmcrPmcDataInfo.type_d = N_DWORD_TYPE
             'start number
-            pmcrPmcDataInfo.datano_s = CInt(MemIndex + i * 4 * F_MAX_ITEM)
+            pmcrPmcDataInfo.datano_s = MemIndex + i * 4 * F_MAX_ITEM
             'end number
-            pmcrPmcDataInfo.datano_e = CInt(MemIndex + i * 4 * F_MAX_ITEM + 4 * nItemInThisWrite - 1)
+            pmcrPmcDataInfo.datano_e = MemIndex + i * 4 * F_MAX_ITEM + 4 * nItemInThisWrite - 1
             'size of transfer buffer
             nLenDatiBuffer = 8 + 4 * nItemInThisWrite
 
@@ -925,9 +925,9 @@ Public Class FANUC
             'data type
             pmcrPmcDataInfo.type_d = N_DWORD_TYPE
             'start number
-            pmcrPmcDataInfo.datano_s = CInt(MemIndex + i * 4 * F_MAX_ITEM)
+            pmcrPmcDataInfo.datano_s = MemIndex + i * 4 * F_MAX_ITEM
             'end number
-            pmcrPmcDataInfo.datano_e = CInt(MemIndex + i * 4 * F_MAX_ITEM + 4 * nItemInThisWrite - 1)
+            pmcrPmcDataInfo.datano_e = MemIndex + i * 4 * F_MAX_ITEM + 4 * nItemInThisWrite - 1
             'size of transfer buffer
             nLenDatiBuffer = 8 + 4 * nItemInThisWrite
 
@@ -990,16 +990,16 @@ Public Class FANUC
                                ByRef ToolLenght_Wear As Double, ByRef ToolLenght_Geometry As Double)
         ' Reads or writes offset types 0 to 3 of one offset number, in the order radius wear,
         ' radius geometry, length wear, length geometry. Values are scaled by 10 ^
-        ' decimal_digit(0) from cnc_getfigure. They are converted by 25.4 when the parameter bit
-        ' and bIsMetric fall into the two mixed cases below.
+        ' decimal_digit(0) from cnc_getfigure. They are converted by 25.4 when the CNC and the tool
+        ' table use different units (bCncInch and bToolTableInch differ).
         Dim nRet As Integer
         Dim i As Integer
         Dim pslprSettingProInfo As New Focas1.IODBPSD_1()
         Dim todrToolOffsetData As New Focas1.ODBTOFS()
         Dim nValue As Integer
         Dim dValue As Double
-        Dim dValuesDefined As Boolean
-        Dim bIsMetric As Boolean
+        Dim bCncInch As Boolean
+        Dim bToolTableInch As Boolean
 
         Dim num_of_digit As Short
         Dim decimal_digit(31) As Short
@@ -1010,10 +1010,9 @@ Public Class FANUC
         If F_CheckRetError_Cnc(nRet, "cnc_rdparam F_RW_LengthOffset CNC.FANUC") Then
             Throw New NcException("ERR cnc_rdparam F_RW_LengthOffset CNC.FANUC")
         End If
-        ' Bit 2 (mask &H4) of parameter 0, read here, decides together with bIsMetric whether a
-        ' 25.4 conversion is applied.
-        dValuesDefined = (pslprSettingProInfo.cdata And &H4UL) = &H4UL
-        bIsMetric = CncLib.Config.Options.CurrentOptions.ToolTable_Inch
+        ' Bit 2 (mask &H4) of parameter 0, read here, is set when the CNC takes inch input.
+        bCncInch = (pslprSettingProInfo.cdata And &H4UL) = &H4UL
+        bToolTableInch = CncLib.Config.Options.CurrentOptions.ToolTable_Inch
 
         nRet = Focas1.cnc_getfigure(nLibHandle(1), _
         1, _
@@ -1034,13 +1033,13 @@ Public Class FANUC
                     Case 2 : dValue = ToolLenght_Wear
                     Case 3 : dValue = ToolLenght_Geometry
                 End Select
-                ' Worked example with decimal_digit(0) = 3: 1.5 becomes 1500. When dValuesDefined
-                ' is set and bIsMetric is False, this is divided by 25.4 to 59.055, and the
+                ' Worked example with decimal_digit(0) = 3: 1.5 becomes 1500. When bCncInch is
+                ' set and bToolTableInch is False, this is divided by 25.4 to 59.055, and the
                 ' assignment to the Integer rounds it to 59.
                 dValue = dValue * (10 ^ decimal_digit(0))
-                If dValuesDefined And Not bIsMetric Then
+                If bCncInch And Not bToolTableInch Then
                     nValue = dValue / 25.4#
-                ElseIf Not dValuesDefined And bIsMetric Then
+                ElseIf Not bCncInch And bToolTableInch Then
                     nValue = dValue * 25.4#
                 Else
                     nValue = dValue
@@ -1068,9 +1067,9 @@ Public Class FANUC
                 End If
                 ' Reading that 59 back in the same state gives 59 * 25.4 = 1498.6 and then 1.4986,
                 ' so a write followed by a read can differ in the last digits.
-                If dValuesDefined And Not bIsMetric Then
+                If bCncInch And Not bToolTableInch Then
                     dValue = todrToolOffsetData.data * 25.4#
-                ElseIf Not dValuesDefined And bIsMetric Then
+                ElseIf Not bCncInch And bToolTableInch Then
                     dValue = todrToolOffsetData.data / 25.4#
                 Else
                     dValue = todrToolOffsetData.data
@@ -1306,8 +1305,8 @@ Public Class FANUC
             End If
 
             mrmMacroRom = New Focas1.IODBMR()
-            mrmMacroRom.datano_s = CShort(MacroIndex + i * 5)
-            mrmMacroRom.datano_e = CShort(MacroIndex + i * 5 + nItemInThisWrite - 1)
+            mrmMacroRom.datano_s = CShort(MacroIndex + i * F_MAX_MACRO)
+            mrmMacroRom.datano_e = CShort(MacroIndex + i * F_MAX_MACRO + nItemInThisWrite - 1)
             nLenDatiBuffer = 8 + nItemInThisWrite * 8
             If bWrite Then
                 mrmMacroRom.data = New Focas1.IODBMR1
@@ -1319,19 +1318,19 @@ Public Class FANUC
                 ' Writes set only mcr_val. dec_val is left at 0 in the new IODBMR_data, so each
                 ' value goes out as a whole number.
                 If nItemInThisWrite >= 1 Then
-                    mrmMacroRom.data.data1.mcr_val = Value(0 + i * 5)
+                    mrmMacroRom.data.data1.mcr_val = Value(0 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 2 Then
-                    mrmMacroRom.data.data2.mcr_val = Value(1 + i * 5)
+                    mrmMacroRom.data.data2.mcr_val = Value(1 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 3 Then
-                    mrmMacroRom.data.data3.mcr_val = Value(2 + i * 5)
+                    mrmMacroRom.data.data3.mcr_val = Value(2 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 4 Then
-                    mrmMacroRom.data.data4.mcr_val = Value(3 + i * 5)
+                    mrmMacroRom.data.data4.mcr_val = Value(3 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 5 Then
-                    mrmMacroRom.data.data5.mcr_val = Value(4 + i * 5)
+                    mrmMacroRom.data.data5.mcr_val = Value(4 + i * F_MAX_MACRO)
                 End If
 
                 nRet = Focas1.cnc_wrmacror(nLibHandle(nPathActive), _
@@ -1354,19 +1353,19 @@ Public Class FANUC
                     ' Reads divide by 10 ^ dec_val and round to Short: mcr_val 12345 with dec_val
                     ' 3 gives 12.345 and then 12. Results outside -32768 to 32767 raise
                     ' OverflowException.
-                    Value(0 + i * 5) = CType(mrmMacroRom.data.data1.mcr_val / (10 ^ mrmMacroRom.data.data1.dec_val), Short)
+                    Value(0 + i * F_MAX_MACRO) = CType(mrmMacroRom.data.data1.mcr_val / (10 ^ mrmMacroRom.data.data1.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 2 Then
-                    Value(1 + i * 5) = CType(mrmMacroRom.data.data2.mcr_val / (10 ^ mrmMacroRom.data.data2.dec_val), Short)
+                    Value(1 + i * F_MAX_MACRO) = CType(mrmMacroRom.data.data2.mcr_val / (10 ^ mrmMacroRom.data.data2.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 3 Then
-                    Value(2 + i * 5) = CType(mrmMacroRom.data.data3.mcr_val / (10 ^ mrmMacroRom.data.data3.dec_val), Short)
+                    Value(2 + i * F_MAX_MACRO) = CType(mrmMacroRom.data.data3.mcr_val / (10 ^ mrmMacroRom.data.data3.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 4 Then
-                    Value(3 + i * 5) = CType(mrmMacroRom.data.data4.mcr_val / (10 ^ mrmMacroRom.data.data4.dec_val), Short)
+                    Value(3 + i * F_MAX_MACRO) = CType(mrmMacroRom.data.data4.mcr_val / (10 ^ mrmMacroRom.data.data4.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 5 Then
-                    Value(4 + i * 5) = CType(mrmMacroRom.data.data5.mcr_val / (10 ^ mrmMacroRom.data.data5.dec_val), Short)
+                    Value(4 + i * F_MAX_MACRO) = CType(mrmMacroRom.data.data5.mcr_val / (10 ^ mrmMacroRom.data.data5.dec_val), Short)
                 End If
             End If
         Next i
@@ -1437,8 +1436,8 @@ Public Class FANUC
             End If
 
             mrmMacroRom = New Focas1.IODBMR()
-            mrmMacroRom.datano_s = CShort(MacroIndex + i * 5)
-            mrmMacroRom.datano_e = CShort(MacroIndex + i * 5 + nItemInThisWrite - 1)
+            mrmMacroRom.datano_s = CShort(MacroIndex + i * F_MAX_MACRO)
+            mrmMacroRom.datano_e = CShort(MacroIndex + i * F_MAX_MACRO + nItemInThisWrite - 1)
             nLenDatiBuffer = 8 + nItemInThisWrite * 8
             If bWrite Then
                 mrmMacroRom.data = New Focas1.IODBMR1
@@ -1448,37 +1447,37 @@ Public Class FANUC
                 mrmMacroRom.data.data4 = New Focas1.IODBMR_data
                 mrmMacroRom.data.data5 = New Focas1.IODBMR_data
                 If nItemInThisWrite >= 1 Then
-                    mrmMacroRom.data.data1.dec_val = GetNumDec(Value(0 + i * 5))
+                    mrmMacroRom.data.data1.dec_val = GetNumDec(Value(0 + i * F_MAX_MACRO))
                 End If
                 If nItemInThisWrite >= 2 Then
-                    mrmMacroRom.data.data2.dec_val = GetNumDec(Value(1 + i * 5))
+                    mrmMacroRom.data.data2.dec_val = GetNumDec(Value(1 + i * F_MAX_MACRO))
                 End If
                 If nItemInThisWrite >= 3 Then
-                    mrmMacroRom.data.data3.dec_val = GetNumDec(Value(2 + i * 5))
+                    mrmMacroRom.data.data3.dec_val = GetNumDec(Value(2 + i * F_MAX_MACRO))
                 End If
                 If nItemInThisWrite >= 4 Then
-                    mrmMacroRom.data.data4.dec_val = GetNumDec(Value(3 + i * 5))
+                    mrmMacroRom.data.data4.dec_val = GetNumDec(Value(3 + i * F_MAX_MACRO))
                 End If
                 If nItemInThisWrite >= 5 Then
-                    mrmMacroRom.data.data5.dec_val = GetNumDec(Value(4 + i * 5))
+                    mrmMacroRom.data.data5.dec_val = GetNumDec(Value(4 + i * F_MAX_MACRO))
                 End If
                 If nItemInThisWrite >= 1 Then
                     ' dec_val must be set before this block because mcr_val is scaled by it. CInt
                     ' rounds the product. Magnitudes above 2147483647 can only occur in the
                     ' 0-decimal band, and they raise OverflowException.
-                    mrmMacroRom.data.data1.mcr_val = CInt(Value(0 + i * 5) * (10 ^ mrmMacroRom.data.data1.dec_val))
+                    mrmMacroRom.data.data1.mcr_val = CInt(Value(0 + i * F_MAX_MACRO) * (10 ^ mrmMacroRom.data.data1.dec_val))
                 End If
                 If nItemInThisWrite >= 2 Then
-                    mrmMacroRom.data.data2.mcr_val = CInt(Value(1 + i * 5) * (10 ^ mrmMacroRom.data.data2.dec_val))
+                    mrmMacroRom.data.data2.mcr_val = CInt(Value(1 + i * F_MAX_MACRO) * (10 ^ mrmMacroRom.data.data2.dec_val))
                 End If
                 If nItemInThisWrite >= 3 Then
-                    mrmMacroRom.data.data3.mcr_val = CInt(Value(2 + i * 5) * (10 ^ mrmMacroRom.data.data3.dec_val))
+                    mrmMacroRom.data.data3.mcr_val = CInt(Value(2 + i * F_MAX_MACRO) * (10 ^ mrmMacroRom.data.data3.dec_val))
                 End If
                 If nItemInThisWrite >= 4 Then
-                    mrmMacroRom.data.data4.mcr_val = CInt(Value(3 + i * 5) * (10 ^ mrmMacroRom.data.data4.dec_val))
+                    mrmMacroRom.data.data4.mcr_val = CInt(Value(3 + i * F_MAX_MACRO) * (10 ^ mrmMacroRom.data.data4.dec_val))
                 End If
                 If nItemInThisWrite >= 5 Then
-                    mrmMacroRom.data.data5.mcr_val = CInt(Value(4 + i * 5) * (10 ^ mrmMacroRom.data.data5.dec_val))
+                    mrmMacroRom.data.data5.mcr_val = CInt(Value(4 + i * F_MAX_MACRO) * (10 ^ mrmMacroRom.data.data5.dec_val))
                 End If
 
 
@@ -1501,19 +1500,19 @@ Public Class FANUC
                 If nItemInThisWrite >= 1 Then
                     ' Reads return mcr_val / 10 ^ dec_val as a Double, so 750000000 with dec_val 8
                     ' gives 7.5.
-                    Value(0 + i * 5) = mrmMacroRom.data.data1.mcr_val / (10 ^ mrmMacroRom.data.data1.dec_val)
+                    Value(0 + i * F_MAX_MACRO) = mrmMacroRom.data.data1.mcr_val / (10 ^ mrmMacroRom.data.data1.dec_val)
                 End If
                 If nItemInThisWrite >= 2 Then
-                    Value(1 + i * 5) = mrmMacroRom.data.data2.mcr_val / (10 ^ mrmMacroRom.data.data2.dec_val)
+                    Value(1 + i * F_MAX_MACRO) = mrmMacroRom.data.data2.mcr_val / (10 ^ mrmMacroRom.data.data2.dec_val)
                 End If
                 If nItemInThisWrite >= 3 Then
-                    Value(2 + i * 5) = mrmMacroRom.data.data3.mcr_val / (10 ^ mrmMacroRom.data.data3.dec_val)
+                    Value(2 + i * F_MAX_MACRO) = mrmMacroRom.data.data3.mcr_val / (10 ^ mrmMacroRom.data.data3.dec_val)
                 End If
                 If nItemInThisWrite >= 4 Then
-                    Value(3 + i * 5) = mrmMacroRom.data.data4.mcr_val / (10 ^ mrmMacroRom.data.data4.dec_val)
+                    Value(3 + i * F_MAX_MACRO) = mrmMacroRom.data.data4.mcr_val / (10 ^ mrmMacroRom.data.data4.dec_val)
                 End If
                 If nItemInThisWrite >= 5 Then
-                    Value(4 + i * 5) = mrmMacroRom.data.data5.mcr_val / (10 ^ mrmMacroRom.data.data5.dec_val)
+                    Value(4 + i * F_MAX_MACRO) = mrmMacroRom.data.data5.mcr_val / (10 ^ mrmMacroRom.data.data5.dec_val)
                 End If
             End If
         Next i
@@ -1569,8 +1568,8 @@ Public Class FANUC
             End If
 
             pmrMacroRom = New Focas1.IODBPR()
-            pmrMacroRom.datano_s = MacroIndex + i * 5
-            pmrMacroRom.datano_e = MacroIndex + i * 5 + nItemInThisWrite - 1
+            pmrMacroRom.datano_s = MacroIndex + i * F_MAX_MACRO
+            pmrMacroRom.datano_e = MacroIndex + i * F_MAX_MACRO + nItemInThisWrite - 1
             nLenDatiBuffer = E_PARAM + nItemInThisWrite * 8
             If bWrite Then
                 pmrMacroRom.data = New Focas1.IODBPR1
@@ -1580,19 +1579,19 @@ Public Class FANUC
                 pmrMacroRom.data.data4 = New Focas1.IODBPR_data
                 pmrMacroRom.data.data5 = New Focas1.IODBPR_data
                 If nItemInThisWrite >= 1 Then
-                    pmrMacroRom.data.data1.mcr_val = Value(0 + i * 5)
+                    pmrMacroRom.data.data1.mcr_val = Value(0 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 2 Then
-                    pmrMacroRom.data.data2.mcr_val = Value(1 + i * 5)
+                    pmrMacroRom.data.data2.mcr_val = Value(1 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 3 Then
-                    pmrMacroRom.data.data3.mcr_val = Value(2 + i * 5)
+                    pmrMacroRom.data.data3.mcr_val = Value(2 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 4 Then
-                    pmrMacroRom.data.data4.mcr_val = Value(3 + i * 5)
+                    pmrMacroRom.data.data4.mcr_val = Value(3 + i * F_MAX_MACRO)
                 End If
                 If nItemInThisWrite >= 5 Then
-                    pmrMacroRom.data.data5.mcr_val = Value(4 + i * 5)
+                    pmrMacroRom.data.data5.mcr_val = Value(4 + i * F_MAX_MACRO)
                 End If
 
                 nRet = Focas1.cnc_wrpmacror(nLibHandle(nPathActive), _
@@ -1612,19 +1611,19 @@ Public Class FANUC
                 End If
 
                 If nItemInThisWrite >= 1 Then
-                    Value(0 + i * 5) = CType(pmrMacroRom.data.data1.mcr_val / (10 ^ pmrMacroRom.data.data1.dec_val), Short)
+                    Value(0 + i * F_MAX_MACRO) = CType(pmrMacroRom.data.data1.mcr_val / (10 ^ pmrMacroRom.data.data1.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 2 Then
-                    Value(1 + i * 5) = CType(pmrMacroRom.data.data2.mcr_val / (10 ^ pmrMacroRom.data.data2.dec_val), Short)
+                    Value(1 + i * F_MAX_MACRO) = CType(pmrMacroRom.data.data2.mcr_val / (10 ^ pmrMacroRom.data.data2.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 3 Then
-                    Value(2 + i * 5) = CType(pmrMacroRom.data.data3.mcr_val / (10 ^ pmrMacroRom.data.data3.dec_val), Short)
+                    Value(2 + i * F_MAX_MACRO) = CType(pmrMacroRom.data.data3.mcr_val / (10 ^ pmrMacroRom.data.data3.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 4 Then
-                    Value(3 + i * 5) = CType(pmrMacroRom.data.data4.mcr_val / (10 ^ pmrMacroRom.data.data4.dec_val), Short)
+                    Value(3 + i * F_MAX_MACRO) = CType(pmrMacroRom.data.data4.mcr_val / (10 ^ pmrMacroRom.data.data4.dec_val), Short)
                 End If
                 If nItemInThisWrite >= 5 Then
-                    Value(4 + i * 5) = CType(pmrMacroRom.data.data5.mcr_val / (10 ^ pmrMacroRom.data.data5.dec_val), Short)
+                    Value(4 + i * F_MAX_MACRO) = CType(pmrMacroRom.data.data5.mcr_val / (10 ^ pmrMacroRom.data.data5.dec_val), Short)
                 End If
             End If
         Next i
