@@ -23,9 +23,8 @@ Namespace CNC
                 End Select
 
             Catch ex As Exception
-                Dim x = ex.Message
                 NC = Nothing
-                Throw New NcException("ERR CreateNC " & x, ex)
+                Throw New NcException("ERR CreateNC " & ex.Message, ex)
             End Try
         End Sub
 

@@ -256,8 +256,7 @@ Namespace CNC
         ''' The base always returns an empty string; derived classes supply the text.
         ''' </summary>
         Public Overrides Function ToString() As String
-            Dim result As String = ""
-            Return result
+            Return ""
         End Function
 
     End Class

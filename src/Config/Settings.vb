@@ -14,7 +14,7 @@ Public Class Settings
 
     ''' <summary>
     ''' This is the last array index, not a count. The HEADS_PANEL and TOOLTABLE arrays are sized
-    ''' New String(19), so raising this without resizing them overflows the loops.
+    ''' by it.
     ''' </summary>
     Private Const MAX_NUM_TOOLTABLE_PATH As Integer = 19
 
@@ -87,7 +87,7 @@ Public Class Settings
         Public Property HeadsPanel_ReverseOrder() As Boolean
 
         <Category("HEADS_PANEL"), Browsable(True), DisplayName("Name"), Description("Name")> _
-        Public Property HeadsPanel_Name() As String() = New String(19) {}
+        Public Property HeadsPanel_Name() As String() = New String(MAX_NUM_TOOLTABLE_PATH) {}
 
         <Category("SETTINGS"), Browsable(True), DisplayName("Follow CNC"), Description("OpPanel follow CNC window status")> _
         Public Property OpPanel_FollowCnc() As Boolean
@@ -111,10 +111,10 @@ Public Class Settings
         Public Property ToolTable_Remote() As Boolean = False
 
         <Category("TOOLTABLE"), Browsable(True), DisplayName("PATH"), Description("PATH")> _
-        Public Property ToolTable_Path() As String() = New String(19) {}
+        Public Property ToolTable_Path() As String() = New String(MAX_NUM_TOOLTABLE_PATH) {}
 
         <Category("TOOLTABLE"), Browsable(True), DisplayName("DESCRIPTION"), Description("DESCRIPTION")> _
-        Public Property ToolTable_Descr() As String() = New String(19) {}
+        Public Property ToolTable_Descr() As String() = New String(MAX_NUM_TOOLTABLE_PATH) {}
 
         <Category("TOOLTABLE"), Browsable(True), DisplayName("CCOUNTPATHS"), Description("ToolTable paths number")> _
         Public Property ToolTable_CountPaths() As Integer = 0
@@ -160,7 +160,7 @@ Public Class Settings
     Public Shared Sub LoadSettings(Optional bReadToolTable As Boolean = True)
 
         Dim Value As Integer
-        Dim Value_Single As Single
+        Dim FontSize As Single
 
         Dim sPathINIFile As String = sPathFile + "\" + My.Application.Info.AssemblyName + ".ini"
         If My.Computer.FileSystem.FileExists(sPathINIFile) = False Then Exit Sub
@@ -238,18 +238,18 @@ Public Class Settings
             ' 1366x768 gives 9.75 pt, and any unlisted size, including 0x0, gives 8.25 pt.
             Select Case .OpPanel_ScreenSize
                 Case New Size(800, 600)
-                    Value_Single = 6.75
+                    FontSize = 6.75
                 Case New Size(1024, 768), New Size(2048, 768)
-                    Value_Single = 8.25
+                    FontSize = 8.25
                 Case New Size(1280, 800), New Size(1366, 768), New Size(1280, 1024)
-                    Value_Single = 9.75
+                    FontSize = 9.75
                 Case Else
-                    Value_Single = 8.25
+                    FontSize = 8.25
             End Select
 
             ' A new Font is built on every load and is not copied by SettingsToEdit or
             ' EditToSettings, so only h carries it.
-            .DefaultFont = New Font("Tahoma", Value_Single, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+            .DefaultFont = New Font("Tahoma", FontSize, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
             .TcpSocket_Ip = Trim(iniFile.GetString("SETTINGS", "TCPSOCKET_IP", "192.168.139.100"))
             .TcpSocket_Port = iniFile.GetInteger("SETTINGS", "TCPSOCKET_PORT", "4999")
