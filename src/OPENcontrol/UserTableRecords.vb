@@ -76,9 +76,9 @@ Namespace OPENcontrol
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
 			' Copy the hidden backing delegate first, so a handler removed on another thread
 			' between the test and the call cannot leave a null delegate to invoke.
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
@@ -111,9 +111,9 @@ Namespace OPENcontrol
 		End Property
 
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
@@ -186,9 +186,9 @@ Namespace OPENcontrol
 		End Property
 
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
@@ -234,9 +234,9 @@ Namespace OPENcontrol
 		End Property
 
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
@@ -292,9 +292,9 @@ Namespace OPENcontrol
 		End Property
 
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
@@ -331,9 +331,9 @@ Namespace OPENcontrol
 		End Property
 
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
@@ -389,9 +389,9 @@ Namespace OPENcontrol
 		End Property
 
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
@@ -440,9 +440,9 @@ Namespace OPENcontrol
 		End Property
 
 		Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-			Dim propertyChanged__1 As PropertyChangedEventHandler = Me.PropertyChangedEvent
-			If propertyChanged__1 IsNot Nothing Then
-				propertyChanged__1(Me, New PropertyChangedEventArgs(propertyName))
+			Dim handler As PropertyChangedEventHandler = Me.PropertyChangedEvent
+			If handler IsNot Nothing Then
+				handler(Me, New PropertyChangedEventArgs(propertyName))
 			End If
 		End Sub
 	End Class
